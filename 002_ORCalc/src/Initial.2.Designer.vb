@@ -1,0 +1,53 @@
+Partial Class Initial
+    Inherits ORCalc.MyForm
+
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents TabControl1 As TabControl
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents TextBox2 As TextBox
+    Friend WithEvents TextBox1 As TextBox
+    Friend WithEvents Button1 As Button
+    Friend WithEvents Button2 As Button
+    Friend WithEvents MaskedTextBox1 As MaskedTextBox
+    Friend WithEvents MaskedTextBox2 As MaskedTextBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label33 As Label
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents MaskedTextBox_EAnumber As TextBox
+    Friend WithEvents TextBox_EA_Trading_Address As TextBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents TextBox_EA_Name As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents TextBox_EA_Trading_Name As TextBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents GroupBox6 As GroupBox
+    Friend WithEvents TextBox_Other_HVAC As TextBox
+    Friend WithEvents ComboBox_HVAC_System As ComboBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
+    Friend WithEvents ComboBox_Internal_Environment As ComboBox
+    Friend WithEvents GroupBox2 As GroupBox
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents TextBox_Address_Line4 As TextBox
+    Friend WithEvents TextBox_Address_PostTown As TextBox
+    Friend WithEvents TextBox_Address_Line3 As TextBox
+    Friend WithEvents TextBox_Address_Line2 As TextBox
+    Friend WithEvents MaskedTextBox_PostCode As MaskedTextBox
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents TextBox_Address_Line1 As TextBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+End Class

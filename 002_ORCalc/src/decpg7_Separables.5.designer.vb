@@ -1,0 +1,54 @@
+Partial Class decpg7_Separables
+    Inherits ORCalc.MyForm
+
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label16 As Label
+    Friend WithEvents Label15 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents Label13 As Label
+    Friend WithEvents ComboBox2 As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents GroupBox3 As GroupBox
+    Friend WithEvents FuelDataEntry13 As CustContLib.FuelDataEntry
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents Label10 As Label
+    Friend WithEvents FuelDataEntry22 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry24 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry23 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry21 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry20 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry19 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry18 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry17 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry16 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry15 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry14 As CustContLib.FuelDataEntry
+    Friend WithEvents GroupBox4 As GroupBox
+    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
+    Friend WithEvents Label12 As Label
+    Friend WithEvents Label17 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label20 As Label
+    Friend WithEvents TextBox_Separable_13 As TextBox
+    Friend WithEvents TextBox_Separable_22 As TextBox
+    Friend WithEvents TextBox_Separable_24 As TextBox
+    Friend WithEvents TextBox_Separable_23 As TextBox
+    Friend WithEvents TextBox_Separable_21 As TextBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents Label27 As Label
+    Friend WithEvents TextBox_Separable_20 As TextBox
+    Friend WithEvents TextBox_Separable_19 As TextBox
+    Friend WithEvents TextBox_Separable_18 As TextBox
+    Friend WithEvents TextBox_Separable_17 As TextBox
+    Friend WithEvents TextBox_Separable_16 As TextBox
+    Friend WithEvents TextBox_Separable_15 As TextBox
+    Friend WithEvents TextBox_Separable_14 As TextBox
+    Friend WithEvents Label33 As Label
+    Friend WithEvents Label34 As Label
+    Friend WithEvents Label35 As Label
+    Friend WithEvents Label37 As Label
+End Class

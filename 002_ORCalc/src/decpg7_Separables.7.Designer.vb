@@ -1,0 +1,51 @@
+Partial Class decpg7_Separables
+    Inherits MyForm
+
+    Friend WithEvents FuelDataEntry37 As CustContLib.FuelDataEntry
+    Friend WithEvents Label57 As Label
+    Friend WithEvents Label58 As Label
+    Friend WithEvents Label59 As Label
+    Friend WithEvents Label60 As Label
+    Friend WithEvents Label61 As Label
+    Friend WithEvents FuelDataEntry46 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry48 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry47 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry45 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry44 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry43 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry42 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry41 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry40 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry39 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry38 As CustContLib.FuelDataEntry
+    Friend WithEvents GroupBox8 As GroupBox
+    Friend WithEvents TableLayoutPanel4 As TableLayoutPanel
+    Friend WithEvents Label62 As Label
+    Friend WithEvents Label63 As Label
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents TextBox_Separable_37 As TextBox
+    Friend WithEvents TextBox_Separable_48 As TextBox
+    Friend WithEvents TextBox_Separable_46 As TextBox
+    Friend WithEvents TextBox_Separable_47 As TextBox
+    Friend WithEvents TextBox_Separable_45 As TextBox
+    Friend WithEvents Label67 As Label
+    Friend WithEvents Label68 As Label
+    Friend WithEvents TextBox_Separable_44 As TextBox
+    Friend WithEvents TextBox_Separable_43 As TextBox
+    Friend WithEvents TextBox_Separable_42 As TextBox
+    Friend WithEvents TextBox_Separable_41 As TextBox
+    Friend WithEvents TextBox_Separable_40 As TextBox
+    Friend WithEvents TextBox_Separable_39 As TextBox
+    Friend WithEvents TextBox_Separable_38 As TextBox
+    Friend WithEvents Label69 As Label
+    Friend WithEvents Label70 As Label
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label73 As Label
+    Friend WithEvents ComboBox5 As ComboBox
+    Friend WithEvents Label74 As Label
+    Friend WithEvents GroupBox9 As GroupBox
+    Friend WithEvents FuelDataEntry49 As CustContLib.FuelDataEntry
+    Friend WithEvents Label75 As Label
+End Class
