@@ -240,6 +240,27 @@ Partial Public Class Initial
         End If
     End Sub
 
+    Public Sub UploadInitialPageSettings()
+        'save global varables to settings object
+        My.Settings.AssessorName = ActiveFile.EAName
+        My.Settings.TradingName = ActiveFile.TradingName
+        My.Settings.TradingAddress = ActiveFile.TradingAddress
+        My.Settings.AccreditingBody = ActiveFile.AccreditationSchemeName
+        My.Settings.AssessorNumber = ActiveFile.CertificateNumber
+
+        'Save insurance settings
+        My.Settings.Insurance = ActiveFile.InsuranceGiven
+        My.Settings.InsurerName = ActiveFile.INSInsurer
+        My.Settings.InsurerNo = ActiveFile.INSPolicyNo
+        My.Settings.InsuranceStart = ActiveFile.INSEffective.GetValueOrDefault(Date.MinValue)
+        My.Settings.InsuranceEnd = ActiveFile.INSExpiry.GetValueOrDefault(Date.MinValue)
+        My.Settings.InsurancePI = ActiveFile.INSPILimit.GetValueOrDefault(0)
+
+        'Save default country details
+        My.Settings.SelectedRegistryCode = ActiveFile.CountryAnalysis
+        My.Settings.SelectedCountry = ActiveFile.CountryCode
+    End Sub
+
     Public Overrides Sub UpdateData()
         'Set initial information details on screen
         'Do not persist control_count

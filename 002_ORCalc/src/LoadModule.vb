@@ -217,6 +217,26 @@ Module LoadModule
 
     End Sub
 
+    ''' <summary>
+    ''' Clears the open file and its pages for a fresh start, without asking to save.
+    ''' </summary>
+    Public Sub NewDEC(ByVal ShowChoice As Boolean)
+        ORC_MDI_Pages.CurrentForm = Nothing
+        For Each f As Form In MDI.MdiChildren()
+            f.Close()
+        Next
+        SV.meForm = Nothing
+        ActiveFile = Nothing
+        DataLoaded = False
+        GV.PrevCtrl = Nothing
+        MDI.UpdateMDIText("")
+        MDI.DisbleMenus()
+        If ShowChoice Then
+            Dim pc As New ProjectChoice
+            pc.ShowDialog(MDI)
+        End If
+    End Sub
+
     Friend Function LoadORC(ByVal ORCFileName As String, ByVal ResetVarsAndForms As Boolean) As Boolean
 
         ' Closes every child window; ActiveFile is replaced again below whether or not this runs.

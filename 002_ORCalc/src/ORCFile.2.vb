@@ -1,14 +1,4 @@
 Partial Friend Class ORCFile
-    Private m_Benchmarks As Boolean
-    Private m_FloorAreas As Boolean
-    Private m_PastData As Boolean
-    Private m_DDCorrect As Boolean
-    Private m_OccCorrect As Boolean
-    Private m_ElecHeatValidData As Boolean
-    Private m_ElecHeat As Boolean
-    Private m_FuelConsumptionValidData As Boolean
-    Private m_FuelConsumptionExists As Boolean
-    Private m_SepConsumption As Boolean
 
     Private Sub Check_Benchmarks()
         'check benchmark data
@@ -255,10 +245,10 @@ Partial Friend Class ORCFile
                 ' This counts days, not months: the distance between the period end and one year
                 ' after its start. A 400-day period gives 35 and fails; 340 days gives 25 and
                 ' passes, so 334 to 396 days are allowed.
-                Dim monthsApart As Integer = Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, ThermalStartDate), ThermalEndDate))
+                Dim monthsApart As Integer = Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, ThermalStartDate.Value), ThermalEndDate.Value))
                 ' Each end of the period must also lie within 31 days of the matching assessment
                 ' date.
-                Dim daysApart As Integer = Math.Max(Math.Abs(DateDiff(DateInterval.Day, ThermalStartDate, ActiveFile.AssessmentStartDate)), Math.Abs(DateDiff(DateInterval.Day, ThermalEndDate, ActiveFile.AssessmentEndDate)))
+                Dim daysApart As Integer = Math.Max(Math.Abs(DateDiff(DateInterval.Day, ThermalStartDate.Value, ActiveFile.AssessmentStartDate.Value)), Math.Abs(DateDiff(DateInterval.Day, ThermalEndDate.Value, ActiveFile.AssessmentEndDate.Value)))
                 If monthsApart > maxMonths Or daysApart > 31 Then
                     m_ElecHeatValidData = False
                 End If
@@ -296,8 +286,8 @@ Partial Friend Class ORCFile
                 End If
                 Dim maxMonths As Integer = 31
                 ' Uses the same 334 to 396 day and 31-day boundary rules as the thermal period.
-                Dim monthsApart As Integer = Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, FuelStartDate(i)), FuelEndDate(i)))
-                Dim daysApart As Integer = Math.Max(Math.Abs(DateDiff(DateInterval.Day, FuelStartDate(i), ActiveFile.AssessmentStartDate)), Math.Abs(DateDiff(DateInterval.Day, FuelEndDate(i), ActiveFile.AssessmentEndDate)))
+                Dim monthsApart As Integer = Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, FuelStartDate(i).Value), FuelEndDate(i).Value))
+                Dim daysApart As Integer = Math.Max(Math.Abs(DateDiff(DateInterval.Day, FuelStartDate(i).Value, ActiveFile.AssessmentStartDate.Value)), Math.Abs(DateDiff(DateInterval.Day, FuelEndDate(i).Value, ActiveFile.AssessmentEndDate.Value)))
                 If i = 0 Then maxMonths = 31
                 If monthsApart > maxMonths Or daysApart > 31 Then
                     m_FuelConsumptionValidData = False

@@ -12,19 +12,11 @@ Partial Friend Class ORCFile
     'Past Data
 
     'renewables
-    ''' <summary>
-    ''' Jagged array of answer IDs in the form "000n-00m". Check_ARQuestion reads the first two
-    ''' entries of each row.
-    ''' </summary>
-    Public SelectID()() As String
 
     'extra DEC info required
 
     'DEC Status
 
-    Private m_InitialInfo As Boolean
-    Private m_OSRGeneration, m_CO2Factors, m_ACSurvey, m_BuildingInfo As Boolean
-    Private m_ARQuestion, m_ARSelect, m_ARCarbon As Boolean
 
     'A copy of the full check for data completeness from ORC
     Public Function CheckCIPForSeparables(b As Integer, Optional checkEnergy As Boolean = True) As Boolean

@@ -1,6 +1,5 @@
 Imports System.Xml
 Partial Friend Class ORCFile
-    Public SelectID()() As String
     ''' <summary>
     ''' Loads the advisory-report fields from node n into this object; the DEC fields are expected
     ''' to be loaded first, because Building-Environment and Floor-Area are taken from here only
@@ -114,7 +113,7 @@ Partial Friend Class ORCFile
                 If Not String.IsNullOrEmpty(NodeInnerText) Then
                     ' The text must contain a "-", otherwise index 1 is out of range; entries
                     ' whose second part is "000" are skipped.
-                    Dim NodeInnerTextAr() As String = NodeInnerText.Split("-", StringSplitOptions.None)
+                    Dim NodeInnerTextAr() As String = NodeInnerText.Split({"-"}, StringSplitOptions.None)
                     If NodeInnerTextAr(1) <> "000" Then
                         ReDim Preserve SelectID(SelectID.Length)
                         SelectID(SelectID.Length - 1) = New String(1) {}
@@ -136,7 +135,7 @@ Partial Friend Class ORCFile
                 For Each Node As XmlNode In NodeList
                     Dim NodeInnerText As String = Node.InnerText
                     If Not String.IsNullOrEmpty(NodeInnerText) Then
-                        Dim NodeInnerTextAr() As String = NodeInnerText.Split("-", StringSplitOptions.None)
+                        Dim NodeInnerTextAr() As String = NodeInnerText.Split({"-"}, StringSplitOptions.None)
                         If NodeInnerTextAr(1) <> "000" Then
                             ReDim Preserve SelectID(SelectID.Length)
                             SelectID(SelectID.Length - 1) = New String(1) {}

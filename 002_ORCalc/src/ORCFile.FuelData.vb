@@ -2,8 +2,6 @@ Imports System.Xml
 
 Partial Friend Class ORCFile
 
-    Public Delegate Sub CheckMyPropertiesNowEventHandler()
-
     ''' <summary>
     ''' Share of the typical total CO2 density for MainBenchmark. With fraction 0.6, fossil 80 and
     ''' total 200, dependant gives 0.6 × 0.4 = 0.24 and otherwise 0.4 × 0.4 = 0.16. The two always

@@ -207,6 +207,10 @@ Partial Friend Class ORCFile
     Public ServicesQty(2) As String
     Private SurveyDate As String 'only for Early SFP Assessments(Jan - April 2008)
     'ARhide
+    ''' <summary>
+    ''' Jagged array of answer IDs in the form "000n-00m". Check_ARQuestion reads the first two
+    ''' entries of each row.
+    ''' </summary>
     Public SelectID()() As String = {}  'this arrays contains the Number and Image ID for each transaction type
     Private Temp_Image_Path As String 'keeps the image path for DEC or AR  
     Private ElectricThermalCO2 As Decimal? = Decimal.Zero

@@ -304,7 +304,7 @@ Partial Public Class advrep1
         c = New System.Windows.Forms.ComboBox
         With c
             ' The name keeps only the ID part before the first dash.
-            .Name = QID.Split("-", System.StringSplitOptions.None)(0) & "-000" '0003-000, 0004-000, 0021-000 etc
+            .Name = QID.Split({"-"}, System.StringSplitOptions.None)(0) & "-000" '0003-000, 0004-000, 0021-000 etc
             .Tag = "ddl" & QNum.ToString
             .Margin = New System.Windows.Forms.Padding(3, 3, 3, 3)
             .DropDownStyle = ComboBoxStyle.DropDownList
@@ -359,7 +359,7 @@ Partial Public Class advrep1
         l = New CustContLib.CustomCheckedListBox
 
         With l
-            .Name = QID.Split("-", System.StringSplitOptions.None)(0) & "-000" '0003-000, 0004-000, 0021-000 etc
+            .Name = QID.Split({"-"}, System.StringSplitOptions.None)(0) & "-000" '0003-000, 0004-000, 0021-000 etc
             .Tag = "ddl" & QNum.ToString
             .Margin = New System.Windows.Forms.Padding(3, 3, 3, 3)
             .CheckOnClick = True

@@ -24,6 +24,9 @@ Partial Public Class advrep1
     Private AR_Question_Groups(10) As Integer
     Private m_PageValid As Boolean = False
 
+    ' The question tabs built by LoadQuestions, keyed by tab name.
+    Private TempTabs As Collection
+
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -35,6 +38,12 @@ Partial Public Class advrep1
             components.Dispose()
         End If
         MyBase.Dispose(disposing)
+    End Sub
+
+    Private Sub Skip_Questions(sender As Object, e As EventArgs)
+    End Sub
+
+    Private Sub LoseFocus(sender As Object, e As EventArgs)
     End Sub
 
 End Class

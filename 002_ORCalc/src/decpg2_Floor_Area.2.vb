@@ -230,7 +230,7 @@ Partial Public Class decpg2_Floor_Area
             ' copies the area unchanged. With a factor of 0.8, an area of 1000 shows as 800. The
             ' product is written without formatting.
             If cb.SelectedIndex = 1 And tbArea.Text <> "" Then  'GIA to NIA
-                tbTUFA.Text = CDbl(tbArea.Text) * CDbl(Find_RepMult(ActiveFile.Benchmarks.Item(BenchmarkIndex)))
+                tbTUFA.Text = CDbl(tbArea.Text) * CDbl(Find_RepMult(ActiveFile.Benchmarks(BenchmarkIndex)))
             Else
                 tbTUFA.Text = tbArea.Text
             End If

@@ -406,7 +406,7 @@ Public Class decpg5_Electric_Heating
             ActiveFile.ThermalConsumption = Nothing
         Else
             ' This reads the metering flag set above, so it matches the current combo choice.
-            If ActiveFile.ElectricHeatingMetered() Then
+            If ActiveFile.ElectricHeatingMetered Then
                 ActiveFile.ThermalConsumption = CDec(FuelDataEntry2.TextBoxText)
             Else
                 If FuelDataEntry1.TextBoxText = "" Then

@@ -46,19 +46,19 @@ Partial Public Class decpg7_Separables
                     ' branch disables the Item(1) groups while the valid branch enables the
                     ' Item(0) groups.
                     Select Case sender.parent.text
-                        Case ActiveFile.Benchmarks.Item(1)
+                        Case ActiveFile.Benchmarks(1)
                             GroupBox3.Enabled = False
                             GroupBox4.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(0)
+                        Case ActiveFile.Benchmarks(0)
                             GroupBox1.Enabled = False
                             GroupBox2.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(2)
+                        Case ActiveFile.Benchmarks(2)
                             GroupBox5.Enabled = False
                             GroupBox6.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(3)
+                        Case ActiveFile.Benchmarks(3)
                             GroupBox7.Enabled = False
                             GroupBox8.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(4)
+                        Case ActiveFile.Benchmarks(4)
                             GroupBox9.Enabled = False
                             GroupBox10.Enabled = False
                     End Select
@@ -70,19 +70,19 @@ Partial Public Class decpg7_Separables
                     Label11.ForeColor = Color.Red
                     Label11.Text = "Total separable energy area must be less than total usable floor area."
                     Select Case sender.parent.text
-                        Case ActiveFile.Benchmarks.Item(1)
+                        Case ActiveFile.Benchmarks(1)
                             GroupBox3.Enabled = False
                             GroupBox4.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(0)
+                        Case ActiveFile.Benchmarks(0)
                             GroupBox1.Enabled = False
                             GroupBox2.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(2)
+                        Case ActiveFile.Benchmarks(2)
                             GroupBox5.Enabled = False
                             GroupBox6.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(3)
+                        Case ActiveFile.Benchmarks(3)
                             GroupBox7.Enabled = False
                             GroupBox8.Enabled = False
-                        Case ActiveFile.Benchmarks.Item(4)
+                        Case ActiveFile.Benchmarks(4)
                             GroupBox9.Enabled = False
                             GroupBox10.Enabled = False
                     End Select
@@ -92,26 +92,26 @@ Partial Public Class decpg7_Separables
                     Dim oFuel As New FuelDataEntry
                     Calc_365(oFuel)
                     Select Case sender.parent.text
-                        Case ActiveFile.Benchmarks.Item(0)
+                        Case ActiveFile.Benchmarks(0)
                             ' Only the edited benchmark's box and groups are re-enabled. Next
                             ' stays as it was, so an earlier error keeps the page blocked until
                             ' something else enables it.
                             TextBox_B1_SeparableArea.Enabled = True
                             GroupBox1.Enabled = True
                             GroupBox2.Enabled = True
-                        Case ActiveFile.Benchmarks.Item(1)
+                        Case ActiveFile.Benchmarks(1)
                             TextBox_B2_SeparableArea.Enabled = True
                             GroupBox3.Enabled = True
                             GroupBox4.Enabled = True
-                        Case ActiveFile.Benchmarks.Item(2)
+                        Case ActiveFile.Benchmarks(2)
                             TextBox_B3_SeparableArea.Enabled = True
                             GroupBox5.Enabled = True
                             GroupBox6.Enabled = True
-                        Case ActiveFile.Benchmarks.Item(3)
+                        Case ActiveFile.Benchmarks(3)
                             TextBox_B4_SeparableArea.Enabled = True
                             GroupBox7.Enabled = True
                             GroupBox8.Enabled = True
-                        Case ActiveFile.Benchmarks.Item(4)
+                        Case ActiveFile.Benchmarks(4)
                             TextBox_B5_SeparableArea.Enabled = True
                             GroupBox9.Enabled = True
                             GroupBox10.Enabled = True
@@ -140,19 +140,19 @@ Partial Public Class decpg7_Separables
                 ' event.
                 sender.text = ""
                 Select Case sender.parent.text
-                    Case ActiveFile.Benchmarks.Item(1)
+                    Case ActiveFile.Benchmarks(1)
                         GroupBox3.Enabled = False
                         GroupBox4.Enabled = False
-                    Case ActiveFile.Benchmarks.Item(0)
+                    Case ActiveFile.Benchmarks(0)
                         GroupBox1.Enabled = False
                         GroupBox2.Enabled = False
-                    Case ActiveFile.Benchmarks.Item(2)
+                    Case ActiveFile.Benchmarks(2)
                         GroupBox5.Enabled = False
                         GroupBox6.Enabled = False
-                    Case ActiveFile.Benchmarks.Item(3)
+                    Case ActiveFile.Benchmarks(3)
                         GroupBox7.Enabled = False
                         GroupBox8.Enabled = False
-                    Case ActiveFile.Benchmarks.Item(4)
+                    Case ActiveFile.Benchmarks(4)
                         GroupBox9.Enabled = False
                         GroupBox10.Enabled = False
                 End Select

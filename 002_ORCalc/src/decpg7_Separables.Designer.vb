@@ -980,4 +980,47 @@ Partial Class decpg7_Separables
         InitializeComponentPart3()
         InitializeComponentPart4()
     End Sub
+    Friend WithEvents Panel7 As Panel
+    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents TabPage3 As TabPage
+    Friend WithEvents TabPage4 As TabPage
+    Friend WithEvents TabPage5 As TabPage
+    Friend WithEvents FuelDataEntry1 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry2 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry3 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry4 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry5 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry6 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry7 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry8 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry9 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry10 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry11 As CustContLib.FuelDataEntry
+    Friend WithEvents FuelDataEntry12 As CustContLib.FuelDataEntry
+    Friend WithEvents TextBox_Separable_1 As TextBox
+    Friend WithEvents TextBox_Separable_2 As TextBox
+    Friend WithEvents TextBox_Separable_3 As TextBox
+    Friend WithEvents TextBox_Separable_4 As TextBox
+    Friend WithEvents TextBox_Separable_5 As TextBox
+    Friend WithEvents TextBox_Separable_6 As TextBox
+    Friend WithEvents TextBox_Separable_7 As TextBox
+    Friend WithEvents TextBox_Separable_8 As TextBox
+    Friend WithEvents TextBox_Separable_9 As TextBox
+    Friend WithEvents TextBox_Separable_10 As TextBox
+    Friend WithEvents TextBox_Separable_11 As TextBox
+    Friend WithEvents TextBox_Separable_12 As TextBox
+    Friend WithEvents GroupBox_Comment As GroupBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents Label22 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label26 As Label
+    Friend WithEvents Label28 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label31 As Label
+    Friend WithEvents Label32 As Label
 End Class

@@ -79,7 +79,7 @@ Public Class decpg9_CO2
         If haveOther And TextBox_CO2factor_Other.Text = "" Then
             ' Indexes 9, 10 and 11 are Other, District Heating and District Cooling, in the same
             ' order as the emission boxes below.
-            TempFactors.Item(9) = 0
+            TempFactors(9) = 0
             CheckBoxes(False)
         Else
 
@@ -87,7 +87,7 @@ Public Class decpg9_CO2
                 ' Decimal.Round rounds halves to even by default: 0.235 becomes 0.24, 0.225
                 ' becomes 0.22.
                 Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_Other.Text), 2)
-                TempFactors.Item(9) = foo1
+                TempFactors(9) = foo1
                 CheckBoxes(True)
             Catch ex As Exception
 
@@ -100,13 +100,13 @@ Public Class decpg9_CO2
     Private Sub TextBox_CO2factor_DistrictHeating_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_CO2factor_DistrictHeating.TextChanged
 
         If haveDH And TextBox_CO2factor_DistrictHeating.Text = "" Then
-            TempFactors.Item(10) = 0
+            TempFactors(10) = 0
             CheckBoxes(False)
         Else
 
             Try
                 Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_DistrictHeating.Text), 2)
-                TempFactors.Item(10) = foo1
+                TempFactors(10) = foo1
                 CheckBoxes(True)
             Catch ex As Exception
 
@@ -119,12 +119,12 @@ Public Class decpg9_CO2
     Private Sub TextBox_CO2factor_DistrictCooling_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_CO2factor_DistrictCooling.TextChanged
 
         If haveDC And TextBox_CO2factor_DistrictCooling.Text = "" Then
-            TempFactors.Item(11) = 0
+            TempFactors(11) = 0
             CheckBoxes(False)
         Else
             Try
                 Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_DistrictCooling.Text), 2)
-                TempFactors.Item(11) = foo1
+                TempFactors(11) = foo1
                 CheckBoxes(True)
             Catch ex As Exception
 
@@ -169,18 +169,18 @@ Public Class decpg9_CO2
 
     Sub dec9Update_Boxes()
 
-        TextBox_Electric_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(0), 3)
-        TextBox_NaturalGas_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(1), 3)
-        TextBox_LPG_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(2), 3)
-        TextBox_Biogas_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(3), 3)
-        TextBox_Oil_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(4), 3)
-        TextBox_Coal_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(5), 3)
-        TextBox_Anthracite_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(6), 3)
-        TextBox_SmokelessFuel_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(7), 3)
-        TextBox_Biomass_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(8), 3)
-        TextBox_Other_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(9), 3)
-        TextBox_DistrictHeating_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(10), 3)
-        TextBox_DistrictCooling_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2.Item(11), 3)
+        TextBox_Electric_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(0), 3)
+        TextBox_NaturalGas_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(1), 3)
+        TextBox_LPG_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(2), 3)
+        TextBox_Biogas_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(3), 3)
+        TextBox_Oil_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(4), 3)
+        TextBox_Coal_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(5), 3)
+        TextBox_Anthracite_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(6), 3)
+        TextBox_SmokelessFuel_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(7), 3)
+        TextBox_Biomass_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(8), 3)
+        TextBox_Other_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(9), 3)
+        TextBox_DistrictHeating_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(10), 3)
+        TextBox_DistrictCooling_CO2.Text = RoundandFormat(ActiveFile.Relevant365CO2(11), 3)
 
         'Add in Page "9" Data
 
@@ -269,16 +269,16 @@ Public Class decpg9_CO2
         Next
 
         ' A missing factor becomes 0 so the calculations below always receive a number.
-        If TempFactors.Item(9) Is Nothing Then
-            TempFactors.Item(9) = 0
+        If TempFactors(9) Is Nothing Then
+            TempFactors(9) = 0
         End If
 
-        If TempFactors.Item(10) Is Nothing Then
-            TempFactors.Item(10) = 0
+        If TempFactors(10) Is Nothing Then
+            TempFactors(10) = 0
         End If
 
-        If TempFactors.Item(11) Is Nothing Then
-            TempFactors.Item(11) = 0
+        If TempFactors(11) Is Nothing Then
+            TempFactors(11) = 0
         End If
 
         If ActiveFile.OtherName IsNot Nothing Then
@@ -296,20 +296,20 @@ Public Class decpg9_CO2
 
         ' A fuel counts as present when its consumption is zero or more, so zero consumption still
         ' enables its factor box; only a negative value marks it absent.
-        If LoadModule.ActiveFile.FuelConsumption.Item(9) >= 0 Then
+        If LoadModule.ActiveFile.FuelConsumption(9) >= 0 Then
             haveOther = True
         Else
             haveOther = False
         End If
 
 
-        If LoadModule.ActiveFile.FuelConsumption.Item(10) >= 0 Then
+        If LoadModule.ActiveFile.FuelConsumption(10) >= 0 Then
             haveDH = True
         Else
             haveDH = False
         End If
 
-        If LoadModule.ActiveFile.FuelConsumption.Item(11) >= 0 Then
+        If LoadModule.ActiveFile.FuelConsumption(11) >= 0 Then
             haveDC = True
         Else
             haveDC = False
@@ -320,53 +320,53 @@ Public Class decpg9_CO2
 
             ' Assigning Text raises TextChanged, which recalculates the totals and raises
             ' PageNowValid.
-            If LoadModule.ActiveFile.ConversionFactors.Item(9) IsNot Nothing Then
+            If LoadModule.ActiveFile.ConversionFactors(9) IsNot Nothing Then
                 TextBox_CO2factor_Other.Enabled = True
-                TextBox_CO2factor_Other.Text = LoadModule.ActiveFile.ConversionFactors.Item(9)
+                TextBox_CO2factor_Other.Text = LoadModule.ActiveFile.ConversionFactors(9)
                 TextBox_CO2factor_Other.SelectedText = Nothing
             Else
-                LoadModule.ActiveFile.Relevant365CO2.Item(9) = 0
+                LoadModule.ActiveFile.Relevant365CO2(9) = 0
                 mobool = True
                 TextBox_CO2factor_Other.Enabled = True
             End If
         Else
             TextBox_CO2factor_Other.Enabled = False
             ' An absent fuel's emission is cleared, and RoundandFormat shows it as 0.000.
-            LoadModule.ActiveFile.Relevant365CO2.Item(9) = Nothing
+            LoadModule.ActiveFile.Relevant365CO2(9) = Nothing
         End If
 
 
         If haveDH Then
 
-            If Not (LoadModule.ActiveFile.ConversionFactors.Item(10) Is Nothing) Then
+            If Not (LoadModule.ActiveFile.ConversionFactors(10) Is Nothing) Then
                 TextBox_CO2factor_DistrictHeating.Enabled = True
-                TextBox_CO2factor_DistrictHeating.Text = LoadModule.ActiveFile.ConversionFactors.Item(10)
+                TextBox_CO2factor_DistrictHeating.Text = LoadModule.ActiveFile.ConversionFactors(10)
                 TextBox_CO2factor_DistrictHeating.SelectedText = Nothing
             Else
-                LoadModule.ActiveFile.Relevant365CO2.Item(10) = 0
+                LoadModule.ActiveFile.Relevant365CO2(10) = 0
                 mobool = True
                 TextBox_CO2factor_DistrictHeating.Enabled = True
             End If
         Else
             TextBox_CO2factor_DistrictHeating.Enabled = False
-            LoadModule.ActiveFile.Relevant365CO2.Item(10) = Nothing
+            LoadModule.ActiveFile.Relevant365CO2(10) = Nothing
         End If
 
 
         If haveDC Then
 
-            If Not (LoadModule.ActiveFile.ConversionFactors.Item(11) Is Nothing) Then
+            If Not (LoadModule.ActiveFile.ConversionFactors(11) Is Nothing) Then
                 TextBox_CO2factor_DistrictCooling.Enabled = True
-                TextBox_CO2factor_DistrictCooling.Text = LoadModule.ActiveFile.ConversionFactors.Item(11)
+                TextBox_CO2factor_DistrictCooling.Text = LoadModule.ActiveFile.ConversionFactors(11)
                 TextBox_CO2factor_DistrictCooling.SelectedText = Nothing
             Else
-                LoadModule.ActiveFile.Relevant365CO2.Item(11) = 0
+                LoadModule.ActiveFile.Relevant365CO2(11) = 0
                 mobool = True
                 TextBox_CO2factor_DistrictCooling.Enabled = True
             End If
         Else
             TextBox_CO2factor_DistrictCooling.Enabled = False
-            LoadModule.ActiveFile.Relevant365CO2.Item(11) = Nothing
+            LoadModule.ActiveFile.Relevant365CO2(11) = Nothing
         End If
 
         ' Next stays disabled if any present fuel had no stored factor when the page loaded.
@@ -382,21 +382,21 @@ Public Class decpg9_CO2
         ' An empty box stores Nothing. Otherwise the value is stored rounded to 2 places, and CDec
         ' throws if the text is not numeric.
         If TextBox_CO2factor_Other.Text = "" Then
-            LoadModule.ActiveFile.ConversionFactors.Item(9) = Nothing
+            LoadModule.ActiveFile.ConversionFactors(9) = Nothing
         Else
-            LoadModule.ActiveFile.ConversionFactors.Item(9) = Decimal.Round(CDec(TextBox_CO2factor_Other.Text), 2)
+            LoadModule.ActiveFile.ConversionFactors(9) = Decimal.Round(CDec(TextBox_CO2factor_Other.Text), 2)
         End If
 
         If TextBox_CO2factor_DistrictHeating.Text = "" Then
-            LoadModule.ActiveFile.ConversionFactors.Item(10) = Nothing
+            LoadModule.ActiveFile.ConversionFactors(10) = Nothing
         Else
-            LoadModule.ActiveFile.ConversionFactors.Item(10) = Decimal.Round(CDec(TextBox_CO2factor_DistrictHeating.Text), 2)
+            LoadModule.ActiveFile.ConversionFactors(10) = Decimal.Round(CDec(TextBox_CO2factor_DistrictHeating.Text), 2)
         End If
 
         If TextBox_CO2factor_DistrictCooling.Text = "" Then
-            LoadModule.ActiveFile.ConversionFactors.Item(11) = Nothing
+            LoadModule.ActiveFile.ConversionFactors(11) = Nothing
         Else
-            LoadModule.ActiveFile.ConversionFactors.Item(11) = Decimal.Round(CDec(TextBox_CO2factor_DistrictCooling.Text), 2)
+            LoadModule.ActiveFile.ConversionFactors(11) = Decimal.Round(CDec(TextBox_CO2factor_DistrictCooling.Text), 2)
         End If
 
         Return False

@@ -1,0 +1,3 @@
+Public Class SumOut
+
+End Class

@@ -1,0 +1,3 @@
+Public Class decpg6_Fuel_Consumption
+
+End Class
