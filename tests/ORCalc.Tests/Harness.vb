@@ -1,0 +1,131 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program as LoadModule.Main does (shared state, fonts, version, web settings, main
+''' window with its arguments) against the shipped DUMMY CIPS.xml, and answers the modal dialogs
+''' it opens: each queued answer takes the next dialog; with none queued, a message box gets its
+''' first button and any other dialog is cancelled. Message box texts are kept in Messages.
+''' </summary>
+Public Module Harness
+
+    Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private Ticker As Timer
+
+    Public ReadOnly Property AppDir As String
+        Get
+            Return Path.GetDirectoryName(GetType(frmMDI).Assembly.Location)
+        End Get
+    End Property
+
+    ''' <summary>Starts the main window; without args it opens ProjectChoice, answered by choice.</summary>
+    Public Sub Start(Optional args() As String = Nothing, Optional choice As Action(Of Form) = Nothing)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-GB")
+        Messages.Clear() : Answers.Clear()
+        ORCalc.My.MySettings.Default.storedCIPstr = Path.Combine(AppDir, "Databases", "DUMMY CIPS.xml")
+        SV = New SharedVar
+        GV = New GUIVar
+        SetFonts()
+        SetVersionInfo()
+        Outputs.PopulateWebConnectionSettings()
+        Ticker = New Timer With {.Interval = 50}
+        AddHandler Ticker.Tick, AddressOf AnswerDialogs
+        Ticker.Start()
+        If choice IsNot Nothing Then Answer(choice)
+        MDI = New frmMDI
+        MDI.LoadArgs = If(args, New String() {})
+        MDI.Show()
+        Pump()
+    End Sub
+
+    ''' <summary>Closes the main window without the save prompt and clears the program state.</summary>
+    Public Sub [Stop]()
+        Ticker.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            f.Dispose()
+        Next
+        MDI = Nothing
+        ActiveFile = Nothing
+        ORC_MDI_Pages.CurrentForm = Nothing
+        DataLoaded = False
+    End Sub
+
+    Public Sub Pump()
+        For i = 1 To 10
+            Application.DoEvents()
+        Next
+    End Sub
+
+    Public Sub Answer(a As Action(Of Form))
+        Answers.Enqueue(a)
+    End Sub
+
+    ''' <summary>Answers ProjectChoice with list item n (0 Open, 1 DEC and AR, 2 DEC, 3 AR).</summary>
+    Public Function Choose(n As Integer) As Action(Of Form)
+        Return Sub(f)
+                   Dim lv = DirectCast(Find(f, "ListView1"), ListView)
+                   lv.Items(n).Selected = True
+                   DirectCast(Find(f, "OK_Button"), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Answers an open or save dialog with this file.</summary>
+    Public Function FileDialog(file As String) As Action(Of Form)
+        Return Sub(f)
+                   For Each c In All(f)
+                       If c.GetType() Is GetType(ComboBox) AndAlso DirectCast(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
+                   Next
+                   DirectCast(All(f).First(Function(c) TypeOf c Is Button AndAlso (c.Text = "Open" OrElse c.Text = "Save")), Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>Answers a message box (or any dialog) with this result.</summary>
+    Public Function Reply(r As DialogResult) As Action(Of Form)
+        Return Sub(f)
+                   Note(f)
+                   f.DialogResult = r
+               End Sub
+    End Function
+
+    Public Function Find(parent As Control, name As String) As Control
+        Return parent.Controls.Find(name, True).FirstOrDefault()
+    End Function
+
+    Public Function All(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(All(c)))
+    End Function
+
+    Private Sub Note(f As Form)
+        Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If fi IsNot Nothing Then Messages.Add(CStr(fi.GetValue(f)))
+    End Sub
+
+    Private Busy As Boolean
+    Private ReadOnly Seen As New HashSet(Of Form)
+
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        If Busy Then Exit Sub
+        Dim dlg = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Seen.Contains(f))
+        If dlg Is Nothing Then Exit Sub
+        Seen.Add(dlg)
+        Busy = True
+        Try
+            If Answers.Count > 0 Then
+                Answers.Dequeue()(dlg)
+            ElseIf dlg.GetType().Name = "MessageBoxForm" Then
+                Note(dlg)
+                Dim b = dlg.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Dim kind = If(b Is Nothing, MessageBoxButtons.OK, CType(b.GetValue(dlg), MessageBoxButtons))
+                dlg.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, If(kind = MessageBoxButtons.RetryCancel, DialogResult.Retry, If(kind = MessageBoxButtons.AbortRetryIgnore, DialogResult.Abort, DialogResult.OK)))
+            Else
+                dlg.DialogResult = DialogResult.Cancel
+            End If
+        Finally
+            Busy = False
+        End Try
+    End Sub
+
+End Module
