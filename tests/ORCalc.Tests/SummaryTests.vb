@@ -1,0 +1,52 @@
+''' <summary>
+''' Page E4 with the small DEC and AR file in Data: the rating it shows comes from the entered
+''' consumption, and its buttons reach the output library.
+''' </summary>
+Public Class SummaryTests
+    Implements IDisposable
+
+    Private ReadOnly OrcPath As String = Path.GetFullPath(Path.Combine(Harness.AppDir, "..", "..", "..", "Data", "SummaryDecAr.orc"))
+
+    Private Function OpenSummary() As SumOut
+        ' E1 takes the assessor's details from the settings, as the assessor entered them once.
+        ORCalc.My.MySettings.Default.AssessorNumber = "TEST123456"
+        Harness.Start(New String() {OrcPath})
+        If ActiveFile Is Nothing Then Assert.True(LoadORC(OrcPath, False))
+        MDIChangePage("E4") : Pump()
+        Return Assert.IsType(Of SumOut)(SV.meForm)
+    End Function
+
+    <Fact>
+    Public Sub RatingFollowsConsumption()
+        Dim page = OpenSummary()
+        Dim first = page.TextBox_OpRating.Text
+        Assert.True(CInt(first) > 0, page.Label11.Text)
+
+        ActiveFile.FuelConsumption(1) *= 2
+        MDIChangePage("E1") : MDIChangePage("E4") : Pump()
+        page = Assert.IsType(Of SumOut)(SV.meForm)
+
+        Assert.True(CInt(page.TextBox_OpRating.Text) > CInt(first))
+    End Sub
+
+    <Fact>
+    Public Sub DraftIsSavedAndFinalIsRefused()
+        Dim page = OpenSummary()
+        Dim pdf = Path.Combine(Path.GetTempPath(), "e4-draft-" & Guid.NewGuid().ToString("N") & ".pdf")
+
+        Harness.Answer(Harness.Reply(DialogResult.OK))
+        Harness.Answer(Harness.FileDialog(pdf))
+        page.Button_DraftDEC.PerformClick() : Pump()
+        Assert.True(File.Exists(pdf), String.Join(" | ", Harness.Messages) & " " & page.Label11.Text)
+        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(pdf), 0, 4))
+        File.Delete(pdf)
+
+        page.Button_Final.PerformClick() : Pump()
+        Assert.Contains(Harness.Messages, Function(m) m.StartsWith("Energy Assessor not found"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Harness.Stop()
+    End Sub
+
+End Class
