@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Text
+Imports System.Xml
 
 ''' <summary>
 ''' The main window: every page is shown as its MDI child.
@@ -120,10 +121,230 @@ Public Class frmMDI
 
 #End Region
 
-    Public Sub OpenMRUFile(ByVal fileName As String) Implements MRU.IMRUClient.OpenMRUFile
+#Region "Start and close"
+
+    Private Sub frmMDI_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        mrumanager.Initialize(Me, RecentFilesToolStripMenuItem, My.Settings.RecentFiles)
+        ' Files dropped on the page area arrive at the MDI client, not at the form.
+        For Each c As Control In Controls
+            If TypeOf c Is MdiClient Then
+                c.AllowDrop = True
+                AddHandler c.DragEnter, AddressOf frmMDI_DragEnter
+                AddHandler c.DragDrop, AddressOf frmMDI_DragDrop
+            End If
+        Next
+        UpdateMDIText("")
+        DisbleMenus()
+        UpdateInfoBar(False)
     End Sub
 
-    Public Sub DisplayUserInstructions()
+    ''' <summary>
+    ''' LoadArgs is set after New, so the command line is read once the window is shown.
+    ''' </summary>
+    Private Sub frmMDI_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        If LoadArgs IsNot Nothing AndAlso LoadArgs.Length > 0 Then
+            LoadORC(LoadArgs(0), True)
+        Else
+            Dim pc As New ProjectChoice
+            pc.ShowDialog(Me)
+        End If
     End Sub
+
+    Private Sub frmMDI_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If SaveChangesFirst() = False Then e.Cancel = True
+    End Sub
+
+    ''' <summary>
+    ''' Uploads the open page, then asks about unsaved changes. False means the action is
+    ''' cancelled (Cancel, or Yes and the save failed).
+    ''' </summary>
+    Private Function SaveChangesFirst() As Boolean
+        If ORC_MDI_Pages.CheckingCIP OrElse ActiveFile Is Nothing Then Return True
+        If MdiChildren.Length > 0 Then ORC_MDI_Pages.MDIChangePage(Nothing)
+        If ActiveFile.HasChanged = False Then Return True
+        Select Case MessageBox.Show("Do you want to save the changes to the current file?", My.Application.Info.Title, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+            Case DialogResult.Yes : Return SaveFile()
+            Case DialogResult.No : Return True
+            Case Else : Return False
+        End Select
+    End Function
+
+    ''' <summary>
+    ''' Saves to the file's own .orc path, else asks for one.
+    ''' </summary>
+    Private Function SaveFile() As Boolean
+        Dim ok As Boolean
+        If LCase(Path.GetExtension(ActiveFile.SavedFilePath)) = ".orc" Then
+            ok = ActiveFile.SaveFunction(ActiveFile.SavedFilePath)
+            If ok Then SetStatusText("Data saved")
+        Else
+            ok = SaveORCFile()
+        End If
+        If ok Then ActiveFile.HasChanged = False
+        UpdateInfoBar(True)
+        Return ok
+    End Function
+
+#End Region
+
+#Region "File menu"
+
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NewToolStripMenuItem.Click
+        If SaveChangesFirst() Then NewDEC(True)
+    End Sub
+
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OpenToolStripMenuItem.Click
+        If SaveChangesFirst() = False Then Exit Sub
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "ORC File (*.orc)|*.orc|XML File (*.xml)|*.xml"
+        dlg.Title = "Open Data Input File"
+        If dlg.ShowDialog(Me) = DialogResult.OK Then LoadORC(dlg.FileName, True)
+    End Sub
+
+    Public Sub OpenMRUFile(ByVal fileName As String) Implements MRU.IMRUClient.OpenMRUFile
+        If SaveChangesFirst() = False Then Exit Sub
+        If LoadORC(fileName, True) = False Then mrumanager.Remove(fileName)
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveToolStripMenuItem.Click
+        If MdiChildren.Length > 0 Then ORC_MDI_Pages.MDIChangePage(Nothing)
+        SaveFile()
+    End Sub
+
+    Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SaveAsToolStripMenuItem.Click
+        If MdiChildren.Length > 0 Then ORC_MDI_Pages.MDIChangePage(Nothing)
+        If SaveORCFile() Then ActiveFile.HasChanged = False
+        UpdateInfoBar(True)
+    End Sub
+
+    Private Sub ImportDECToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImportDECToolStripMenuItem.Click
+        ImportReport("Import DEC")
+    End Sub
+
+    Private Sub ImportARToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ImportARToolStripMenuItem.Click
+        ImportReport("Import AR")
+    End Sub
+
+    ''' <summary>
+    ''' Reads the other report into the open file: ReadXML merges into the existing ActiveFile and
+    ''' sets DECCheck/ARCheck for the reports it finds.
+    ''' </summary>
+    Private Sub ImportReport(ByVal title As String)
+        Dim dlg As New OpenFileDialog
+        dlg.Filter = "ORC File (*.orc)|*.orc|XML File (*.xml)|*.xml"
+        dlg.Title = title
+        If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        If MdiChildren.Length > 0 Then ORC_MDI_Pages.MDIChangePage(Nothing)
+        ' With no page open MDIChangePage resets CurrentForm, so E1 is rebuilt from the merged
+        ' data.
+        For Each f As Form In MdiChildren
+            f.Close()
+        Next
+        If ActiveFile.ReadXML(dlg.FileName) Then
+            ActiveFile.CheckForData(Nothing, True)
+            ActiveFile.HasChanged = True
+        End If
+        ORC_MDI_Pages.MDIChangePage("E1")
+    End Sub
+
+    Private Sub ExportDECToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExportDECToolStripMenuItem1.Click
+        ExportReport(Outputs.ORCType.Dec, "Export DEC")
+    End Sub
+
+    Private Sub ExportARToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExportARToolStripMenuItem1.Click
+        ExportReport(Outputs.ORCType.AR, "Export AR")
+    End Sub
+
+    ''' <summary>
+    ''' SaveFunction's steps with a fixed report type, leaving SavedFilePath as it is.
+    ''' </summary>
+    Private Sub ExportReport(ByVal reportType As Outputs.ORCType, ByVal title As String)
+        Dim dlg As New SaveFileDialog
+        dlg.Filter = "XML File (*.xml)|*.xml"
+        dlg.Title = title
+        If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
+        If MdiChildren.Length > 0 Then ORC_MDI_Pages.MDIChangePage(Nothing)
+        Try
+            Dim ms As New MemoryStream
+            Dim writer As New XmlTextWriter(ms, Encoding.UTF8)
+            ActiveFile.WriteXML(writer, reportType, False)
+            Dim xd As New XmlDocument
+            ms.Position = 0
+            xd.Load(ms)
+            Dim nsmgr As New XmlNamespaceManager(xd.NameTable)
+            nsmgr.AddNamespace("CEPC", "DCLG-CEPC")
+            nsmgr.AddNamespace("ns1", "http://www.est.org.uk/DECAR/lodgement")
+            XML_Functions.AddHashNode(xd, "/ns1:LodgeReportRequest", nsmgr)
+            xd.Save(dlg.FileName)
+            writer.Close()
+            SetStatusText("Data exported")
+        Catch ex As Exception
+            SetStatusText("Export failed")
+        End Try
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ExitToolStripMenuItem.Click
+        Close()
+    End Sub
+
+    Private Sub frmMDI_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles Me.DragEnter
+        If allowmdidrop AndAlso e.Data.GetDataPresent(DataFormats.FileDrop) Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Private Sub frmMDI_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles Me.DragDrop
+        If allowmdidrop = False Then Exit Sub
+        Dim files As String() = e.Data.GetData(DataFormats.FileDrop)
+        If files Is Nothing OrElse files.Length <> 1 Then Exit Sub
+        Dim ext As String = LCase(Path.GetExtension(files(0)))
+        If ext <> ".orc" And ext <> ".xml" Then Exit Sub
+        If SaveChangesFirst() Then LoadORC(files(0), True)
+    End Sub
+
+#End Region
+
+#Region "Pages, Tools and Help menus"
+
+    ''' <summary>
+    ''' Page items only: Eitem, E2 and E3 are no page keys.
+    ''' </summary>
+    Private Sub PageItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles E1.Click, E2i1.Click, E2i2.Click, E2i3.Click, E2i4a.Click, E2i4b.Click, E2i5.Click, E2i6.Click, E2i7.Click, E2i8.Click, E2i9.Click, E2i10.Click, E3i1.Click, E3i2.Click, E3i3.Click, E3i4.Click, E4.Click
+        ORC_MDI_Pages.MDIChangePage(CType(sender, ToolStripItem).Name)
+    End Sub
+
+    Private Sub LocateCIPSToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles LocateCIPSToolStripMenuItem.Click
+        CIPSetupFile()
+    End Sub
+
+    Private Sub InternetConnectionSettingsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InternetConnectionSettingsToolStripMenuItem.Click
+        Dim frm As New Proxy
+        frm.ShowDialog(Me)
+    End Sub
+
+    Private Sub InstructionsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles InstructionsToolStripMenuItem.Click
+        DisplayUserInstructions()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AboutToolStripMenuItem.Click
+        Dim frm As New AboutBox1
+        frm.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the plain-text user guide shipped beside the program with the system's viewer.
+    ''' </summary>
+    Public Sub DisplayUserInstructions()
+        Dim guide As String = Path.Combine(My.Application.Info.DirectoryPath, "UserInstructions.txt")
+        Try
+            Process.Start(New ProcessStartInfo(guide) With {.UseShellExecute = True})
+        Catch ex As Exception
+            MessageBox.Show("The user instructions could not be opened. They are in:" & vbNewLine & guide, "User Instructions", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End Try
+    End Sub
+
+#End Region
 
 End Class

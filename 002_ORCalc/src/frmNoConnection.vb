@@ -68,4 +68,8 @@ Public Class frmNoConnection
             ReaFilePath = REAFile.FileName
         End If
     End Sub
+
+    Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
+        My.Settings.NoConnReaFilePath = ReaFilePath
+    End Sub
 End Class
