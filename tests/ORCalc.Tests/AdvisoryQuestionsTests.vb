@@ -34,44 +34,44 @@ Public Class AdvisoryQuestionsTests
     End Function
 
     Private Shared Sub StartAR(Optional file As String = Nothing)
-        If file Is Nothing Then Harness.Start() Else Harness.Start({file}) 'DEVSHIM
-        If ActiveFile Is Nothing Then ActiveFile = New ORCFile(SV, GV) : ActiveFile.ARCheck = True : ActiveFile.DECCheck = False : If file IsNot Nothing Then ActiveFile.ReadXML(file) 'DEVSHIM
-        If ORC_MDI_Pages.CurrentForm Is Nothing Then ORC_MDI_Pages.MDIChangePage("E1") 'DEVSHIM
+        If file Is Nothing Then Harness.Start(choice:=Harness.Choose(3)) Else Harness.Start({file})
         ORC_MDI_Pages.MDIChangePage("E3i2")
         Harness.Pump()
     End Sub
 
     <Fact>
     Public Sub AnswersAreCheckedSavedAndRestored()
-        Dim file = Path.Combine(Path.GetTempPath(), "advrep1_test.orc")
+        Dim file = Path.Combine(Path.GetTempPath(), "e3i2-" & Guid.NewGuid().ToString("N") & ".orc")
         StartAR()
         Try
             Assert.Equal({"TabPageA", "TabPageB", "TabPageC", "TabPageM"}, TabNames())
             For k = 1 To 4
                 Ctl(Of ComboBox)("ComboBox" & k).SelectedIndex = 1
             Next
+            Pick("0005-000", "0005-001")
             Pick("0010-000", "0010-001")
-            Pick("0020-000", "0020-001")
+            Pick("0011-000", "0011-002")
             ' Option 2 of Boilers brings its tab, and so its question, into the check.
             Ctl(Of RadioButton)("RadioButton_Boilers_2").Checked = True
             Assert.Contains("TabPageE", TabNames())
             ' The answer carrying a Goto enables the question after it.
-            Assert.False(Ctl(Of Control)("0012-000").Enabled)
-            Pick("0011-000", "0011-001")
-            Assert.True(Ctl(Of Control)("0012-000").Enabled)
+            Assert.False(Ctl(Of Control)("0007-000").Enabled)
+            Pick("0006-000", "0006-001")
+            Assert.True(Ctl(Of Control)("0007-000").Enabled)
             Dim ok As Boolean
             Dim report = NextReport(ok)
             Assert.Contains("Boilers, Q.1", report)
             Assert.True(ok)
             Assert.Equal("E3i2", ORC_MDI_Pages.CurrentForm)
 
-            Pick("0030-000", "0030-002")
-            Dim list = Ctl(Of CustContLib.CustomCheckedListBox)("0012-000")
-            list.Items.Cast(Of DataRowView).First(Function(r) r("ID").ToString = "0012-002").Row("CHECKED") = "True"
-            Assert.Null(NextReport())
+            Pick("0020-000", "0020-002")
+            Dim list = Ctl(Of CustContLib.CustomCheckedListBox)("0007-000")
+            list.Items.Cast(Of DataRowView).First(Function(r) r("ID").ToString = "0007-002").Row("CHECKED") = "True"
+            Ctl(Of Button)("Button_Next").PerformClick() : Harness.Pump()
             Assert.Equal("E3i3", ORC_MDI_Pages.CurrentForm)
             Assert.True(ActiveFile.p_ARQuestion)
-            Assert.True(ActiveFile.SaveFunction(file))
+            Harness.Answer(Harness.FileDialog(file))
+            MDI.SaveAsToolStripMenuItem.PerformClick() : Harness.Pump()
         Finally
             Harness.Stop()
         End Try
@@ -80,11 +80,11 @@ Public Class AdvisoryQuestionsTests
         Try
             Assert.Equal(1, Ctl(Of ComboBox)("ComboBox4").SelectedIndex)
             Assert.True(Ctl(Of RadioButton)("RadioButton_Boilers_2").Checked)
-            Assert.Equal("0030-002", CType(Ctl(Of ComboBox)("0030-000").SelectedItem, cValue).Value)
-            Assert.Equal("0011-001", CType(Ctl(Of ComboBox)("0011-000").SelectedItem, cValue).Value)
-            Dim list = Ctl(Of CustContLib.CustomCheckedListBox)("0012-000")
+            Assert.Equal("0020-002", CType(Ctl(Of ComboBox)("0020-000").SelectedItem, cValue).Value)
+            Assert.Equal("0006-001", CType(Ctl(Of ComboBox)("0006-000").SelectedItem, cValue).Value)
+            Dim list = Ctl(Of CustContLib.CustomCheckedListBox)("0007-000")
             Assert.True(list.Enabled)
-            Assert.Equal("True", list.Items.Cast(Of DataRowView).First(Function(r) r("ID").ToString = "0012-002")("CHECKED").ToString)
+            Assert.Equal("True", list.Items.Cast(Of DataRowView).First(Function(r) r("ID").ToString = "0007-002")("CHECKED").ToString)
         Finally
             Harness.Stop()
             IO.File.Delete(file)
