@@ -56,7 +56,7 @@ Partial Public Class Initial
         ActiveFile.HVACSystem = ComboBox_HVAC_System.SelectedItem
         ' The prompt text is never stored as a system name. While it is showing, the previous
         ' value is kept.
-        If TextBox_Other_HVAC.Text <> "Enter details of 'Other' here" Then ActiveFile.OtherHVACSystem = TextBox_Other_HVAC.Text
+        If TextBox_Other_HVAC.Text <> "Enter details of 'Other' here." Then ActiveFile.OtherHVACSystem = TextBox_Other_HVAC.Text
         ' This compares against the fuel still stored in the file, so it must run before
         ' MainHeatingFuel is overwritten below. Moving away from Electricity clears the thermal
         ' metering data.

@@ -237,7 +237,7 @@ Public Class decpg9_CO2
                 TextBox_Biomass_CO2_D.Text = RoundandFormat(lggo, 3)
             Case "Anthracite"
                 TextBox_Anthracite_CO2_D.Text = RoundandFormat(lggo, 3)
-            Case "Smokeless fuel (inc coke)"
+            Case "Smokeless Fuel"
                 TextBox_SmokelessFuel_CO2_D.Text = RoundandFormat(lggo, 3)
             Case "Other"
                 TextBox_Other_CO2_D.Text = RoundandFormat(lggo, 3)
