@@ -1,0 +1,173 @@
+Imports System.Xml
+
+''' <summary>
+''' The existing pages (issue 12), each opened as the main window opens it (MDIChangePage), filled
+''' as a user would, moved on with Next, saved and reopened; each also flags one wrong entry.
+''' </summary>
+Public Class PagesTests
+    Implements IDisposable
+
+    Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "orcalc-pages-" & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        Directory.CreateDirectory(Dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Harness.Stop()
+        Directory.Delete(Dir, True)
+    End Sub
+
+    Private Shared Function C(name As String) As Control
+        Return Harness.Find(SV.meForm, name)
+    End Function
+
+    Private Shared Function T(name As String) As String
+        Return C(name).Text
+    End Function
+
+    Private Shared Sub SetText(name As String, value As String)
+        C(name).Focus()
+        C(name).Text = value
+        Harness.Pump()
+    End Sub
+
+    Private Shared Sub Pick(name As String, index As Integer)
+        DirectCast(C(name), ComboBox).SelectedIndex = index
+        Harness.Pump()
+    End Sub
+
+    Private Shared Function NextEnabled() As Boolean
+        Return C("Button_Next").Enabled
+    End Function
+
+    Private Shared Sub NextPage(expected As String)
+        Assert.True(NextEnabled())
+        DirectCast(C("Button_Next"), Button).PerformClick()
+        Harness.Pump()
+        Assert.Equal(expected, ORC_MDI_Pages.CurrentForm)
+    End Sub
+
+    Private Sub Open(key As String)
+        ORC_MDI_Pages.MDIChangePage(key)
+        Harness.Pump()
+        Assert.Equal(key, ORC_MDI_Pages.CurrentForm)
+    End Sub
+
+    ''' <summary>Saves the project (the open page uploads itself first), opens the file again and goes to page key.</summary>
+    Private Function SaveReopen(key As String) As String
+        Dim file = Path.Combine(Dir, "job.orc")
+        Assert.True(ActiveFile.SaveFunction(file))
+        Assert.True(LoadORC(file, True))
+        Open(key)
+        Return file
+    End Function
+
+    ''' <summary>Starts a new DEC and AR and fills E1 (main heating fuel by its list index: 0 Electricity, 1 Natural Gas).</summary>
+    Private Sub NewProjectWithE1(Optional fuel As Integer = 1)
+        Harness.Start(choice:=Harness.Choose(1))
+        SetText("TextBox_EA_Name", "Ann Assessor")
+        SetText("TextBox_EA_Trading_Name", "Assess Ltd")
+        SetText("TextBox_EA_Trading_Address", "1 Trade St")
+        SetText("TextBox_Scheme", "Scheme A")
+        SetText("MaskedTextBox_EAnumber", "ABCD123456")
+        Pick("ComboBox_Related_Disclosure", 0)
+        SetText("TextBox_Occupier", "Occupier Co")
+        SetText("TextBox_Address_Line1", "2 High St")
+        SetText("TextBox_Address_PostTown", "London")
+        SetText("MaskedTextBox_PostCode", "SW1A 1AA")
+        SetText("MaskedTextBox_UPRN", "1234567890")
+        Pick("ComboBox_Transaction_Type", 0)
+        Pick("ComboBox_Internal_Environment", 1)
+        Pick("ComboBox_HVAC_System", 0)
+        Pick("ComboBox_Main_Heat_Fuel", fuel)
+        SetText("MaskedTextBox_Main_Heating_Start", "01/01/2024")
+        SetText("MaskedTextBox_Main_Heating_End", "31/12/2024")
+        Pick("ComboBox_Assessment_Period_Alignment", 1)
+        SetText("MaskedTextBox_Nominated_Date", "01/01/2025")
+        SetText("MaskedTextBox_Inspection_Date", "01/02/2025")
+    End Sub
+
+    ''' <summary>E2i1: Offices (General office, main) and Schools (Secondary school), clicked in the tree.</summary>
+    Private Sub ChooseBenchmarks()
+        Open("E2i1")
+        Dim tv = DirectCast(C("TreeView1"), TreeView)
+        Dim top = Function(name As String) tv.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
+        Dim page = DirectCast(SV.meForm, decpg1_Benchmarks)
+        page.NodeClick(top("Offices").Nodes(0))
+        page.NodeClick(top("Schools").Nodes(1))
+        Pick("ComboBox1", 0)
+    End Sub
+
+    ''' <summary>E2i2: Offices 1000 m2 gross; Schools 100 pupils (alternate metric, multiplier 8).</summary>
+    Private Sub EnterFloorAreas()
+        Open("E2i2")
+        Pick("ComboBox1", 0)
+        SetText("TextBox_Area1", "1000")
+        Pick("ComboBox2", 1)
+        SetText("TextBox_Area2", "100")
+    End Sub
+
+    <Fact>
+    Public Sub E1_InitialInformation_ChecksPostcodeAgainstCips_KeepsEntriesAndAssessorSettings()
+        NewProjectWithE1()
+        SetText("MaskedTextBox_PostCode", "ZZ1 1AA")
+        Assert.Contains("does not match CIPS", T("Label_Comment"))
+        Assert.False(NextEnabled())
+        SetText("MaskedTextBox_PostCode", "SW1A 1AA")
+        NextPage("E2i1")
+        Assert.Equal("Ann Assessor", ORCalc.My.MySettings.Default.AssessorName)
+        Assert.Equal("ABCD123456", ORCalc.My.MySettings.Default.AssessorNumber)
+        SaveReopen("E1")
+        Assert.Equal({"Ann Assessor", "ABCD123456", "2 High St", "SW1A 1AA", "1234567890", "Occupier Co", "Natural Gas", "01/01/2024", "31/12/2024", "01/01/2025"},
+                     {T("TextBox_EA_Name"), T("MaskedTextBox_EAnumber"), T("TextBox_Address_Line1"), T("MaskedTextBox_PostCode"), T("MaskedTextBox_UPRN"), T("TextBox_Occupier"), T("ComboBox_Main_Heat_Fuel"), T("MaskedTextBox_Main_Heating_Start"), T("MaskedTextBox_Main_Heating_End"), T("MaskedTextBox_Nominated_Date")})
+        Assert.True(NextEnabled())
+    End Sub
+
+    <Fact>
+    Public Sub E2i1_Benchmarks_ChosenFromCipsTree_MissingOneIsReplacedOnOpening()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        NextPage("E2i2")
+        Dim file = SaveReopen("E2i1")
+        Assert.Equal("Offices", T("ComboBox1"))
+        Assert.Equal({"Offices", "Schools"}, ActiveFile.Benchmarks.Take(2))
+        ' A file whose building type the CIPS no longer lists opens Missingbenchmark, which offers the nearest one.
+        Dim doc As New XmlDocument
+        doc.Load(file)
+        Dim nm = doc.SelectNodes("//*[local-name()='Benchmark']/*[local-name()='Name']")
+        nm(0).InnerText = "General offices"
+        doc.Save(file)
+        Dim asked As String = Nothing
+        Harness.Answer(Harness.Reply(DialogResult.Yes)) ' inspection date
+        Harness.Answer(Harness.Reply(DialogResult.Yes)) ' 95% declaration
+        Harness.Answer(Sub(f)
+                           asked = f.Name
+                           DirectCast(Harness.Find(f, "butOk"), Button).PerformClick()
+                       End Sub)
+        Assert.True(LoadORC(file, True))
+        Open("E2i1")
+        Assert.Equal("Missingbenchmark", asked)
+        Assert.Equal("General office", ActiveFile.BenchmarksNames(0))
+        Assert.True(NextEnabled())
+    End Sub
+
+    <Fact>
+    Public Sub E2i2_FloorArea_UsesAlternateMetricMultiplier_RefusesMissingArea()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Assert.Equal("800", T("TextBox_Tufa2"))
+        SetText("TextBox_AreaType1", "Plant room")
+        SetText("TextBox_UnConditionedArea_1", "50")
+        SetText("TextBox_Area1", "")
+        Assert.False(NextEnabled())
+        SetText("TextBox_Area1", "1000")
+        NextPage("E2i3")
+        Assert.Equal(1800D, ActiveFile.TUFA)
+        SaveReopen("E2i2")
+        Assert.Equal({"Gross floor area", "1000", "Pupils", "100", "800", "Plant room", "50"},
+                     {T("ComboBox1"), T("TextBox_Area1"), T("ComboBox2"), T("TextBox_Area2"), T("TextBox_Tufa2"), T("TextBox_AreaType1"), T("TextBox_UnConditionedArea_1")})
+    End Sub
+
+End Class
