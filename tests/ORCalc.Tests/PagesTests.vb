@@ -170,4 +170,55 @@ Public Class PagesTests
                      {T("ComboBox1"), T("TextBox_Area1"), T("ComboBox2"), T("TextBox_Area2"), T("TextBox_Tufa2"), T("TextBox_AreaType1"), T("TextBox_UnConditionedArea_1")})
     End Sub
 
+    ''' <summary>Writes a one-report lodgement file: a DEC (type 1) with a rating this year, or another report type.</summary>
+    Private Function EarlierReport(type As Integer) As String
+        Dim file = Path.Combine(Dir, "earlier" & type & ".xml")
+        IO.File.WriteAllText(file, "<ns1:LodgeReportRequest xmlns:ns1='http://www.est.org.uk/DECAR/lodgement' xmlns:CEPC='DCLG-CEPC'><ns1:Report>" &
+            "<CEPC:Report-Header><CEPC:Report-Type>" & type & "</CEPC:Report-Type><CEPC:Property-Details><CEPC:UPRN>1234567890</CEPC:UPRN></CEPC:Property-Details></CEPC:Report-Header>" &
+            "<CEPC:OR-Operational-Rating><CEPC:OR-Assessment-Start-Date>2023-01-01</CEPC:OR-Assessment-Start-Date><CEPC:OR-Assessment-End-Date>2023-12-31</CEPC:OR-Assessment-End-Date>" &
+            "<CEPC:OR-Benchmark-Data><CEPC:Benchmarks><CEPC:Benchmark><CEPC:TUFA>1800</CEPC:TUFA></CEPC:Benchmark></CEPC:Benchmarks></CEPC:OR-Benchmark-Data></CEPC:OR-Operational-Rating>" &
+            "<CEPC:Display-Certificate><CEPC:This-Assessment><CEPC:Nominated-Date>2024-01-01</CEPC:Nominated-Date><CEPC:Energy-Rating>87</CEPC:Energy-Rating>" &
+            "<CEPC:Electricity-CO2>40</CEPC:Electricity-CO2><CEPC:Heating-CO2>30</CEPC:Heating-CO2><CEPC:Renewables-CO2>2</CEPC:Renewables-CO2></CEPC:This-Assessment>" &
+            "<CEPC:Technical-Information><CEPC:Main-Heating-Fuel>Natural Gas</CEPC:Main-Heating-Fuel></CEPC:Technical-Information></CEPC:Display-Certificate></ns1:Report></ns1:LodgeReportRequest>")
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub E2i3_PreviousRatings_ImportedFromEarlierDec_RefusesFileWithoutDec()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Open("E2i3")
+        Harness.Answer(Harness.FileDialog(EarlierReport(2)))
+        DirectCast(C("PY1Import"), Button).PerformClick()
+        Harness.Pump()
+        Assert.Contains(Harness.Messages, Function(m) m.Contains("does not contain a DEC Report"))
+        Assert.Equal("", T("TextBox_Previous_OR1"))
+        Harness.Answer(Harness.FileDialog(EarlierReport(1)))
+        DirectCast(C("PY1Import"), Button).PerformClick()
+        Harness.Pump()
+        Assert.Equal({"87", "1", "2024", "40", "30", "2"}, {T("TextBox_Previous_OR1"), T("TextBox_Previous_OR1_Month"), T("TextBox_Previous_OR1_Year"), T("TextBox_Previous_OR1_ElecCO2"), T("TextBox_Previous_OR1_HeatCO2"), T("TextBox_Previous_OR1_OSR")})
+        NextPage("E2i4a")
+        SaveReopen("E2i3")
+        Assert.Equal({"87", "1", "2024", "40", "30", "2"}, {T("TextBox_Previous_OR1"), T("TextBox_Previous_OR1_Month"), T("TextBox_Previous_OR1_Year"), T("TextBox_Previous_OR1_ElecCO2"), T("TextBox_Previous_OR1_HeatCO2"), T("TextBox_Previous_OR1_OSR")})
+        Assert.True(C("PY1Clear").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub E2i4b_Occupancy_ExtendedHoursWithinCipsLimits_ThenFuelPage()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Open("E2i4b")
+        Assert.False(C("ComboBox1").Enabled) ' Offices allow no extended occupancy
+        Pick("ComboBox2", 1)
+        SetText("TextBox_Benchmark2", "5000")
+        Assert.False(NextEnabled())
+        SetText("TextBox_Benchmark2", "2500")
+        NextPage("E2i6")
+        SaveReopen("E2i4b")
+        Assert.Equal({"Standard Occupancy", "Extended Occupancy", "2500"}, {T("ComboBox1"), T("ComboBox2"), T("TextBox_Benchmark2")})
+        Assert.True(NextEnabled())
+    End Sub
+
 End Class
