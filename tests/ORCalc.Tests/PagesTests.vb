@@ -221,4 +221,29 @@ Public Class PagesTests
         Assert.True(NextEnabled())
     End Sub
 
+    Private Shared Function Row(name As String) As CustContLib.FuelDataEntry
+        Return DirectCast(C(name), CustContLib.FuelDataEntry)
+    End Function
+
+    <Fact>
+    Public Sub E2i5_ElectricHeating_SplitOfTotalElectricity_RefusesHeatingAboveTotal()
+        NewProjectWithE1(fuel:=0)
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Open("E2i5")
+        Assert.Equal("01/01/2024", Row("FuelDataEntry1").MaskedTextBox1.Text)
+        Row("FuelDataEntry1").TextBox1.Text = "60000"
+        Pick("ComboBox_Electric_Heating_Metered", 0)
+        Row("FuelDataEntry2").ComboBox1.SelectedIndex = 0
+        Row("FuelDataEntry2").TextBox1.Text = "70000"
+        Harness.Pump()
+        Assert.Contains("Heating Electricity must be less", T("Label11"))
+        Assert.False(NextEnabled())
+        Row("FuelDataEntry2").TextBox1.Text = "20000"
+        Harness.Pump()
+        NextPage("E2i6")
+        SaveReopen("E2i5")
+        Assert.Equal({"Separately Measured", "60000", "20000", "31/12/2024"}, {T("ComboBox_Electric_Heating_Metered"), Row("FuelDataEntry1").TextBox1.Text, Row("FuelDataEntry2").TextBox1.Text, Row("FuelDataEntry2").MaskedTextBox2.Text})
+    End Sub
+
 End Class
