@@ -246,4 +246,42 @@ Public Class PagesTests
         Assert.Equal({"Separately Measured", "60000", "20000", "31/12/2024"}, {T("ComboBox_Electric_Heating_Metered"), Row("FuelDataEntry1").TextBox1.Text, Row("FuelDataEntry2").TextBox1.Text, Row("FuelDataEntry2").MaskedTextBox2.Text})
     End Sub
 
+    ''' <summary>E2i8: adds a metered on-site renewable with the Create button and fills its row.</summary>
+    Private Function AddRenewable(type As Integer, name As String, generation As String) As Control
+        ' Each row has its own ComboBox_OSR_Type; the page's one is outside the rows.
+        SV.meForm.Controls.Find("ComboBox_OSR_Type", True).Cast(Of ComboBox).First(Function(x) Not C("FlowLayoutPanel1").Contains(x)).SelectedIndex = type
+        SetText("TextBox_OSR_Name", name)
+        DirectCast(C("Button_Create_New_OSR"), Button).PerformClick()
+        Harness.Pump()
+        Dim row = C("FlowLayoutPanel1").Controls.Cast(Of Control).Last()
+        Harness.Find(row, "mtbStartDate").Text = "01/01/2024"
+        Harness.Find(row, "mtbEndDate").Text = "31/12/2024"
+        Harness.Find(row, "tbGeneration").Text = generation
+        Harness.Pump()
+        Return row
+    End Function
+
+    <Fact>
+    Public Sub E2i8_OnSiteRenewables_RowsAddedEditedDeleted_RefusesRowWithoutGeneration()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Open("E2i8")
+        Dim pv = AddRenewable(0, "Roof PV", "")
+        Assert.Contains("Please enter an energy generation", T("Label11"))
+        Assert.False(NextEnabled())
+        Harness.Find(pv, "tbGeneration").Text = "5000"
+        Dim heat = AddRenewable(1, "Solar thermal", "3000")
+        Assert.Equal("3,000.0", T("tbHeat"))
+        Harness.Find(pv, "tbGeneration").Text = "6000"
+        DirectCast(Harness.Find(heat, "btnDelete"), Button).PerformClick()
+        Harness.Pump()
+        Assert.Equal({"6,000.0", "0.0"}, {T("tbElec"), T("tbHeat")})
+        NextPage("E2i9")
+        SaveReopen("E2i8")
+        Dim rows = C("FlowLayoutPanel1").Controls.Cast(Of CustContLib.OSRDataEntry).ToArray()
+        Assert.Equal({"Roof PV", "6000", "31/12/2024"}, {Assert.Single(rows).NameText, rows(0).GenerationText, rows(0).mtbEndDate.Text})
+        Assert.True(NextEnabled())
+    End Sub
+
 End Class
