@@ -161,6 +161,8 @@ Partial Friend Class ORCFile
                 writer.WriteEndElement()
             End If
 
+            If OtherName IsNot Nothing Then writer.WriteElementString("CEPC:Other-Name", OtherName)
+
             If TotalSpecialEnergy IsNot Nothing Then
                 writer.WriteElementString("CEPC:Total-Special-Energy", TotalSpecialEnergy)
             End If

@@ -284,4 +284,41 @@ Public Class PagesTests
         Assert.True(NextEnabled())
     End Sub
 
+    ''' <summary>E2i6: gas (E1's dates), plus a year of Other (named), District Heating and District Cooling.</summary>
+    Private Sub EnterFuels()
+        Open("E2i6")
+        Row("FuelDataEntry2").TextBoxText = "50000"
+        For i = 10 To 12
+            Dim r = Row("FuelDataEntry" & i)
+            r.CheckBox1.Checked = True
+            r.TextBoxText = CStr(i * 100)
+            r.MaskedTextBox1Text = "01/01/2024"
+            r.MaskedTextBox2Text = "31/12/2024"
+            r.ComboBox1.SelectedIndex = 0
+        Next
+        SetText("TextBox_OtherName", "Wood pellets")
+        Harness.Pump()
+    End Sub
+
+    <Fact>
+    Public Sub E2i9_ConversionFactors_OtherAndDistrictEntered_RefusesMissingOne()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        EnterFuels()
+        Open("E2i9")
+        Assert.Equal("Wood pellets", T("lblOther"))
+        SetText("TextBox_CO2factor_Other", "0.3")
+        SetText("TextBox_CO2factor_DistrictCooling", "0.4")
+        SetText("TextBox_CO2factor_DistrictHeating", "0.2")
+        SetText("TextBox_CO2factor_DistrictHeating", "")
+        Assert.False(NextEnabled())
+        SetText("TextBox_CO2factor_DistrictHeating", "0.25")
+        Assert.Equal("0.480", T("TextBox_DistrictCooling_CO2")) ' 1200 kWh at 0.4 kg/kWh
+        NextPage("E3i1")
+        SaveReopen("E2i9")
+        Assert.Equal({"0.3", "0.25", "0.4", "Wood pellets"}, {T("TextBox_CO2factor_Other"), T("TextBox_CO2factor_DistrictHeating"), T("TextBox_CO2factor_DistrictCooling"), T("lblOther")})
+        Assert.True(NextEnabled())
+    End Sub
+
 End Class
