@@ -88,24 +88,24 @@ Public Class PagesTests
         SetText("MaskedTextBox_Inspection_Date", "01/02/2025")
     End Sub
 
-    ''' <summary>E2i1: Offices (General office, main) and Schools (Secondary school), clicked in the tree.</summary>
+    ''' <summary>E2i1: General office (Air conditioned office, main) and Hospital - clinical (Teaching hospital), clicked in the tree.</summary>
     Private Sub ChooseBenchmarks()
         Open("E2i1")
         Dim tv = DirectCast(C("TreeView1"), TreeView)
         Dim top = Function(name As String) tv.Nodes.Cast(Of TreeNode).First(Function(n) n.Text = name)
         Dim page = DirectCast(SV.meForm, decpg1_Benchmarks)
-        page.NodeClick(top("Offices").Nodes(0))
-        page.NodeClick(top("Schools").Nodes(1))
+        page.NodeClick(top("General office").Nodes(0))
+        page.NodeClick(top("Hospital - clinical").Nodes(1))
         Pick("ComboBox1", 0)
     End Sub
 
-    ''' <summary>E2i2: Offices 1000 m2 gross; Schools 100 pupils (alternate metric, multiplier 8).</summary>
+    ''' <summary>E2i2: the office 1000 m2 net lettable (alternate metric, multiplier 0.8); the hospital 1000 m2 gross.</summary>
     Private Sub EnterFloorAreas()
         Open("E2i2")
-        Pick("ComboBox1", 0)
+        Pick("ComboBox1", 1)
         SetText("TextBox_Area1", "1000")
-        Pick("ComboBox2", 1)
-        SetText("TextBox_Area2", "100")
+        Pick("ComboBox2", 0)
+        SetText("TextBox_Area2", "1000")
     End Sub
 
     <Fact>
@@ -130,13 +130,13 @@ Public Class PagesTests
         ChooseBenchmarks()
         NextPage("E2i2")
         Dim file = SaveReopen("E2i1")
-        Assert.Equal("Offices", T("ComboBox1"))
-        Assert.Equal({"Offices", "Schools"}, ActiveFile.Benchmarks.Take(2))
+        Assert.Equal("General office", T("ComboBox1"))
+        Assert.Equal({"General office", "Hospital - clinical"}, ActiveFile.Benchmarks.Take(2))
         ' A file whose building type the CIPS no longer lists opens Missingbenchmark, which offers the nearest one.
         Dim doc As New XmlDocument
         doc.Load(file)
         Dim nm = doc.SelectNodes("//*[local-name()='Benchmark']/*[local-name()='Name']")
-        nm(0).InnerText = "General offices"
+        nm(0).InnerText = "Air conditioned offices"
         doc.Save(file)
         Dim asked As String = Nothing
         Harness.Answer(Harness.Reply(DialogResult.Yes)) ' inspection date
@@ -148,7 +148,7 @@ Public Class PagesTests
         Assert.True(LoadORC(file, True))
         Open("E2i1")
         Assert.Equal("Missingbenchmark", asked)
-        Assert.Equal("General office", ActiveFile.BenchmarksNames(0))
+        Assert.Equal("Air conditioned office", ActiveFile.BenchmarksNames(0))
         Assert.True(NextEnabled())
     End Sub
 
@@ -157,7 +157,7 @@ Public Class PagesTests
         NewProjectWithE1()
         ChooseBenchmarks()
         EnterFloorAreas()
-        Assert.Equal("800", T("TextBox_Tufa2"))
+        Assert.Equal("800", T("TextBox_Tufa1"))
         SetText("TextBox_AreaType1", "Plant room")
         SetText("TextBox_UnConditionedArea_1", "50")
         SetText("TextBox_Area1", "")
@@ -166,8 +166,8 @@ Public Class PagesTests
         NextPage("E2i3")
         Assert.Equal(1800D, ActiveFile.TUFA)
         SaveReopen("E2i2")
-        Assert.Equal({"Gross floor area", "1000", "Pupils", "100", "800", "Plant room", "50"},
-                     {T("ComboBox1"), T("TextBox_Area1"), T("ComboBox2"), T("TextBox_Area2"), T("TextBox_Tufa2"), T("TextBox_AreaType1"), T("TextBox_UnConditionedArea_1")})
+        Assert.Equal({"Net lettable area", "1000", "800", "Gross internal area", "1000", "Plant room", "50"},
+                     {T("ComboBox1"), T("TextBox_Area1"), T("TextBox_Tufa1"), T("ComboBox2"), T("TextBox_Area2"), T("TextBox_AreaType1"), T("TextBox_UnConditionedArea_1")})
     End Sub
 
     ''' <summary>Writes a one-report lodgement file: a DEC (type 1) with a rating this year, or another report type.</summary>
@@ -210,14 +210,14 @@ Public Class PagesTests
         ChooseBenchmarks()
         EnterFloorAreas()
         Open("E2i4b")
-        Assert.False(C("ComboBox1").Enabled) ' Offices allow no extended occupancy
-        Pick("ComboBox2", 1)
-        SetText("TextBox_Benchmark2", "5000")
+        Assert.False(C("ComboBox2").Enabled) ' the hospital allows no extended occupancy
+        Pick("ComboBox1", 1)
+        SetText("TextBox_Benchmark1", "6000")
         Assert.False(NextEnabled())
-        SetText("TextBox_Benchmark2", "2500")
+        SetText("TextBox_Benchmark1", "3000")
         NextPage("E2i6")
         SaveReopen("E2i4b")
-        Assert.Equal({"Standard Occupancy", "Extended Occupancy", "2500"}, {T("ComboBox1"), T("ComboBox2"), T("TextBox_Benchmark2")})
+        Assert.Equal({"Extended Occupancy", "3000", "Standard Occupancy"}, {T("ComboBox1"), T("TextBox_Benchmark1"), T("ComboBox2")})
         Assert.True(NextEnabled())
     End Sub
 
