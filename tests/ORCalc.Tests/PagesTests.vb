@@ -321,4 +321,37 @@ Public Class PagesTests
         Assert.True(NextEnabled())
     End Sub
 
+    <Fact>
+    Public Sub E2i10_AirConditioningSurvey_AnswersKeptWhenThePageIsOpenedAgain()
+        NewProjectWithE1()
+        Open("E2i10")
+        Pick("ComboBox1", 0)
+        Pick("ComboBox2", 0)
+        Assert.False(NextEnabled()) ' rated output not yet given
+        SetText("TextBox1", "120")
+        Pick("ComboBox4", 1)
+        NextPage("E3i1")
+        Open("E2i10")
+        Assert.Equal({"Yes", "Yes", "120", "Yes - Commissioned"}, {T("ComboBox1"), T("ComboBox2"), T("TextBox1"), T("ComboBox4")})
+        Assert.True(ActiveFile.p_ACSurvey)
+    End Sub
+
+    <Fact>
+    Public Sub E3i1_BuildingInfo_LinkedToDec_RefusesFutureInspectionDate()
+        NewProjectWithE1()
+        ChooseBenchmarks()
+        EnterFloorAreas()
+        Open("E3i1")
+        Assert.Equal({"1800", "General office; Hospital - clinical"}, {T("TextBox_AR_TUFA"), T("TextBox_AR_Benchmarks")})
+        SetText("MaskedTextBox_Inspection_Date", Format(Date.Today.AddDays(3), "dd/MM/yyyy"))
+        Assert.Contains(Harness.Messages, Function(m) m.Contains("should not be in the future"))
+        Assert.False(IsDate(T("MaskedTextBox_Inspection_Date")))
+        SetText("MaskedTextBox_Inspection_Date", "03/02/2025")
+        SetText("TextBox_AR_General_Building_Description", "Three-storey office with clinic")
+        NextPage("E3i2")
+        SaveReopen("E3i1")
+        Assert.Equal({"03/02/2025", "Three-storey office with clinic", "1800"}, {T("MaskedTextBox_Inspection_Date"), T("TextBox_AR_General_Building_Description"), T("TextBox_AR_TUFA")})
+        Assert.True(NextEnabled())
+    End Sub
+
 End Class
