@@ -354,4 +354,36 @@ Public Class PagesTests
         Assert.True(NextEnabled())
     End Sub
 
+    ''' <summary>
+    ''' CalendarPopUP on E1: the calendar button opens it; a future inspection date is refused and
+    ''' the pop-up stays open; a past day picked lands in the box and closes it.
+    ''' </summary>
+    <Fact>
+    Public Sub E1_CalendarPopUp_PutsAPickedDateInTheBoxAndRefusesAFutureOne()
+        NewProjectWithE1()
+        Dim pop = DirectCast(C("CalPopUP"), CustContLib.CalendarPopUP)
+        Dim button = DirectCast(C("Button_Set_Inspection_Date"), Button)
+        Dim tab = button.Parent
+        While TypeOf tab IsNot TabPage
+            tab = tab.Parent
+        End While
+        DirectCast(tab.Parent, TabControl).SelectedTab = DirectCast(tab, TabPage)
+        button.PerformClick()
+        Assert.True(pop.Visible)
+        PickDay(pop, Date.Today.AddDays(2))
+        Assert.True(pop.Visible)
+        Assert.Equal("Please enter the correct date.", T("Label_Comment"))
+        Assert.False(IsDate(T("MaskedTextBox_Inspection_Date")))
+        PickDay(pop, New Date(2025, 3, 5))
+        Assert.False(pop.Visible)
+        Assert.Equal("05/03/2025", T("MaskedTextBox_Inspection_Date"))
+    End Sub
+
+    ''' <summary>A user's click on a day of the pop-up's month calendar.</summary>
+    Private Shared Sub PickDay(pop As CustContLib.CalendarPopUP, d As Date)
+        Dim cal = DirectCast(Harness.Find(pop, "MonthCalendar1"), MonthCalendar)
+        cal.SetDate(d)
+        GetType(MonthCalendar).GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cal, {New DateRangeEventArgs(d, d)})
+        Harness.Pump()
+    End Sub
 End Class
