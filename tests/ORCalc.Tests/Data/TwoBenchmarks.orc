@@ -47,26 +47,26 @@
         <CEPC:HVAC-System>Radiators</CEPC:HVAC-System>
       </CEPC:OR-Building-Data>
       <CEPC:OR-Benchmark-Data>
-        <CEPC:Main-Benchmark>Offices</CEPC:Main-Benchmark>
+        <CEPC:Main-Benchmark>General retail</CEPC:Main-Benchmark>
         <CEPC:Benchmarks>
           <CEPC:Benchmark>
-            <CEPC:Name>General office</CEPC:Name>
+            <CEPC:Name>Small shop</CEPC:Name>
             <CEPC:Benchmark-ID>1</CEPC:Benchmark-ID>
-            <CEPC:Area-Metric>Gross floor area</CEPC:Area-Metric>
+            <CEPC:Area-Metric>Sales floor area</CEPC:Area-Metric>
             <CEPC:Floor-Area>1000</CEPC:Floor-Area>
             <CEPC:Special-Uses-Area>0</CEPC:Special-Uses-Area>
             <CEPC:TUFA>1000</CEPC:TUFA>
-            <CEPC:Benchmark>Offices</CEPC:Benchmark>
+            <CEPC:Benchmark>General retail</CEPC:Benchmark>
             <CEPC:Occupancy-Level>Standard Occupancy</CEPC:Occupancy-Level>
           </CEPC:Benchmark>
           <CEPC:Benchmark>
-            <CEPC:Name>Primary school</CEPC:Name>
+            <CEPC:Name>Open plan office</CEPC:Name>
             <CEPC:Benchmark-ID>2</CEPC:Benchmark-ID>
-            <CEPC:Area-Metric>Gross floor area</CEPC:Area-Metric>
+            <CEPC:Area-Metric>Gross internal area</CEPC:Area-Metric>
             <CEPC:Floor-Area>500</CEPC:Floor-Area>
             <CEPC:Special-Uses-Area>0</CEPC:Special-Uses-Area>
             <CEPC:TUFA>500</CEPC:TUFA>
-            <CEPC:Benchmark>Schools</CEPC:Benchmark>
+            <CEPC:Benchmark>General office</CEPC:Benchmark>
             <CEPC:Occupancy-Level>Standard Occupancy</CEPC:Occupancy-Level>
           </CEPC:Benchmark>
         </CEPC:Benchmarks>
