@@ -241,34 +241,34 @@ R:
     Public Sub MenuUpdate()
 
         ' Every item is disabled first, then enabled step by step; each Exit Sub stops at the
-        ' first unfinished step so all later pages stay disabled. Find searches nested menus, and
-        ' (0) fails if a name is missing from the menu.
-        MDI.Eitem.DropDownItems.Find("E1", True)(0).Enabled = True
-        MDI.Eitem.DropDownItems.Find("E2i1", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i2", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i3", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i4a", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i4b", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i8", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E2i9", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = False
-        MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = False
+        ' first unfinished step so all later pages stay disabled. The items are reached by their
+        ' fields: under Mono, DropDownItems.Find ignores searchAllChildren.
+        MDI.E1.Enabled = True
+        MDI.E2i1.Enabled = False
+        MDI.E2i2.Enabled = False
+        MDI.E2i3.Enabled = False
+        MDI.E2i4a.Enabled = False
+        MDI.E2i4b.Enabled = False
+        MDI.E2i5.Enabled = False
+        MDI.E2i6.Enabled = False
+        MDI.E2i7.Enabled = False
+        MDI.E2i8.Enabled = False
+        MDI.E2i9.Enabled = False
+        MDI.E3i1.Enabled = False
+        MDI.E3i2.Enabled = False
+        MDI.E3i3.Enabled = False
+        MDI.E3i4.Enabled = False
+        MDI.E4.Enabled = False
 
         If ActiveFile.DECCheck = True Then
-            MDI.Eitem.DropDownItems.Find("E2", True)(0).Enabled = True
+            MDI.E2.Enabled = True
         Else
-            MDI.Eitem.DropDownItems.Find("E2", True)(0).Enabled = False
+            MDI.E2.Enabled = False
         End If
         If ActiveFile.ARCheck = True Then
-            MDI.Eitem.DropDownItems.Find("E3", True)(0).Enabled = True
+            MDI.E3.Enabled = True
         Else
-            MDI.Eitem.DropDownItems.Find("E3", True)(0).Enabled = False
+            MDI.E3.Enabled = False
         End If
 
         ' Export is offered only when both DEC and AR are in the file; otherwise only the import
@@ -292,12 +292,12 @@ R:
 
         If ActiveFile.DECCheck = True Then
             If ActiveFile.p_InitialInfo = True Then
-                MDI.Eitem.DropDownItems.Find("E2i1", True)(0).Enabled = True
+                MDI.E2i1.Enabled = True
             Else : Exit Sub
             End If
 
             If ActiveFile.p_Benchmarks = True Then
-                MDI.Eitem.DropDownItems.Find("E2i2", True)(0).Enabled = True
+                MDI.E2i2.Enabled = True
             Else : Exit Sub
             End If
 
@@ -305,55 +305,55 @@ R:
             ' reaches E2i5 onward.
             If ActiveFile.DECStatus <> 2 Then
                 If ActiveFile.p_FloorAreas = True Then
-                    MDI.Eitem.DropDownItems.Find("E2i3", True)(0).Enabled = True
+                    MDI.E2i3.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_PastData = True Then
-                    MDI.Eitem.DropDownItems.Find("E2i4a", True)(0).Enabled = True
+                    MDI.E2i4a.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_DDCorrect = True Then
-                    MDI.Eitem.DropDownItems.Find("E2i4b", True)(0).Enabled = True
+                    MDI.E2i4b.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.DECStatus = 0 Then
                     If ActiveFile.MainHeatingFuel = "Electricity" Then
                         If ActiveFile.p_OccCorrect = True Then
-                            MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = True
+                            MDI.E2i5.Enabled = True
                         Else : Exit Sub
                         End If
 
                         If ActiveFile.p_ElecHeat = True Then
-                            MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = True
+                            MDI.E2i6.Enabled = True
                         Else : Exit Sub
                         End If
                     Else
                         ' Without electric main heating E2i5 stays disabled and E2i6 depends on
                         ' p_OccCorrect directly.
-                        MDI.Eitem.DropDownItems.Find("E2i5", True)(0).Enabled = False
+                        MDI.E2i5.Enabled = False
                         If ActiveFile.p_OccCorrect = True Then
-                            MDI.Eitem.DropDownItems.Find("E2i6", True)(0).Enabled = True
+                            MDI.E2i6.Enabled = True
                         Else : Exit Sub
                         End If
                     End If
 
 
                     If ActiveFile.p_FuelConsumptionExists = True Then
-                        MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = True
+                        MDI.E2i7.Enabled = True
                     Else : Exit Sub
                     End If
-                    MDI.Eitem.DropDownItems.Find("E2i7", True)(0).Enabled = True
+                    MDI.E2i7.Enabled = True
 
                     If ActiveFile.p_SepConsumption = True Then
-                        MDI.Eitem.DropDownItems.Find("E2i8", True)(0).Enabled = True
+                        MDI.E2i8.Enabled = True
                     Else : Exit Sub
                     End If
 
                     If ActiveFile.p_OSRGeneration = True Then
-                        MDI.Eitem.DropDownItems.Find("E2i9", True)(0).Enabled = True
+                        MDI.E2i9.Enabled = True
                     Else : Exit Sub
                     End If
                 End If
@@ -362,59 +362,59 @@ R:
             ' p_InitialInfo.
             If ActiveFile.ARCheck = True Then
                 If ActiveFile.p_CO2Factors = True Then
-                    MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = True
+                    MDI.E3i1.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_BuildingInfo = True Then
-                    MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = True
+                    MDI.E3i2.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_ARQuestion = True Then
-                    MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = True
+                    MDI.E3i3.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_ARSelect = True Then
-                    MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = True
+                    MDI.E3i4.Enabled = True
                 Else : Exit Sub
                 End If
 
                 If ActiveFile.p_ARCarbon = True Then
-                    MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True
+                    MDI.E4.Enabled = True
                 Else : Exit Sub
                 End If
             Else
                 If ActiveFile.p_CO2Factors = True Then
-                    MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True
+                    MDI.E4.Enabled = True
                 Else : Exit Sub
                 End If
             End If
         ElseIf ActiveFile.DECCheck = False And ActiveFile.ARCheck = True Then
             ' Without a DEC the AR chain starts from p_InitialInfo.
             If ActiveFile.p_InitialInfo = True Then
-                MDI.Eitem.DropDownItems.Find("E3i1", True)(0).Enabled = True
+                MDI.E3i1.Enabled = True
             Else : Exit Sub
             End If
 
             If ActiveFile.p_BuildingInfo = True Then
-                MDI.Eitem.DropDownItems.Find("E3i2", True)(0).Enabled = True
+                MDI.E3i2.Enabled = True
             Else : Exit Sub
             End If
 
             If ActiveFile.p_ARQuestion = True Then
-                MDI.Eitem.DropDownItems.Find("E3i3", True)(0).Enabled = True
+                MDI.E3i3.Enabled = True
             Else : Exit Sub
             End If
 
             If ActiveFile.p_ARSelect = True Then
-                MDI.Eitem.DropDownItems.Find("E3i4", True)(0).Enabled = True
+                MDI.E3i4.Enabled = True
             Else : Exit Sub
             End If
 
             If ActiveFile.p_ARCarbon = True Then
-                MDI.Eitem.DropDownItems.Find("E4", True)(0).Enabled = True
+                MDI.E4.Enabled = True
             Else : Exit Sub
             End If
         End If
