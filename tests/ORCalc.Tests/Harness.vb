@@ -41,12 +41,13 @@ Public Module Harness
         Pump()
     End Sub
 
-    ''' <summary>Closes the main window without the save prompt and clears the program state.</summary>
+    ''' <summary>Closes the main window without the save prompt and clears the program state and settings.</summary>
     Public Sub [Stop]()
         Ticker.Stop()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             f.Dispose()
         Next
+        ORCalc.My.MySettings.Default.Reset()
         MDI = Nothing
         ActiveFile = Nothing
         ORC_MDI_Pages.CurrentForm = Nothing
@@ -103,29 +104,24 @@ Public Module Harness
         If fi IsNot Nothing Then Messages.Add(CStr(fi.GetValue(f)))
     End Sub
 
-    Private Busy As Boolean
     Private ReadOnly Seen As New HashSet(Of Form)
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        If Busy Then Exit Sub
         Dim dlg = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Seen.Contains(f))
         If dlg Is Nothing Then Exit Sub
+        ' An answer may open the next dialog itself; its tick answers that one, as Seen keeps
+        ' each dialog to one answer.
         Seen.Add(dlg)
-        Busy = True
-        Try
-            If Answers.Count > 0 Then
-                Answers.Dequeue()(dlg)
-            ElseIf dlg.GetType().Name = "MessageBoxForm" Then
-                Note(dlg)
-                Dim b = dlg.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Dim kind = If(b Is Nothing, MessageBoxButtons.OK, CType(b.GetValue(dlg), MessageBoxButtons))
-                dlg.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, If(kind = MessageBoxButtons.RetryCancel, DialogResult.Retry, If(kind = MessageBoxButtons.AbortRetryIgnore, DialogResult.Abort, DialogResult.OK)))
-            Else
-                dlg.DialogResult = DialogResult.Cancel
-            End If
-        Finally
-            Busy = False
-        End Try
+        If Answers.Count > 0 Then
+            Answers.Dequeue()(dlg)
+        ElseIf dlg.GetType().Name = "MessageBoxForm" Then
+            Note(dlg)
+            Dim b = dlg.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim kind = If(b Is Nothing, MessageBoxButtons.OK, CType(b.GetValue(dlg), MessageBoxButtons))
+            dlg.DialogResult = If(kind = MessageBoxButtons.YesNo OrElse kind = MessageBoxButtons.YesNoCancel, DialogResult.Yes, If(kind = MessageBoxButtons.RetryCancel, DialogResult.Retry, If(kind = MessageBoxButtons.AbortRetryIgnore, DialogResult.Abort, DialogResult.OK)))
+        Else
+            dlg.DialogResult = DialogResult.Cancel
+        End If
     End Sub
 
 End Module
