@@ -49,9 +49,9 @@
         <CEPC:Main-Benchmark>General office</CEPC:Main-Benchmark>
         <CEPC:Benchmarks>
           <CEPC:Benchmark>
-            <CEPC:Name>Office</CEPC:Name>
+            <CEPC:Name>Open plan office</CEPC:Name>
             <CEPC:Benchmark-ID>1</CEPC:Benchmark-ID>
-            <CEPC:Area-Metric>Gross floor area</CEPC:Area-Metric>
+            <CEPC:Area-Metric>Gross internal area</CEPC:Area-Metric>
             <CEPC:Floor-Area>1000</CEPC:Floor-Area>
             <CEPC:Special-Uses-Area>0</CEPC:Special-Uses-Area>
             <CEPC:TUFA>1000</CEPC:TUFA>
