@@ -386,4 +386,76 @@ Public Class PagesTests
         GetType(MonthCalendar).GetMethod("OnDateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cal, {New DateRangeEventArgs(d, d)})
         Harness.Pump()
     End Sub
+
+    ''' <summary>E3i2: background answers 000k-001 (REC010 from 0002-001) and Refs REC001, REC002, REC005, REC006; the list of optional questions left out is accepted.</summary>
+    Private Sub AnswerAdvisoryQuestions()
+        Open("E3i2")
+        For k = 1 To 4
+            Pick("ComboBox" & k, 0)
+        Next
+        For Each a In {"0005-002", "0006-002", "0010-002", "0011-001"}
+            Dim cb = DirectCast(C(a.Substring(0, 4) & "-000"), ComboBox)
+            cb.SelectedItem = cb.Items.Cast(Of cValue).First(Function(v) v.Value = a)
+        Next
+        Harness.Answer(Harness.Reply(DialogResult.OK))
+        NextPage("E3i3")
+    End Sub
+
+    ''' <summary>A band list's items as the first word of the recommendation and its payback.</summary>
+    Private Shared Function Items(list As String) As String()
+        Return DirectCast(C(list), ListBox).Items.Cast(Of Data.DataRowView).Select(Function(r) r("Recommendation").ToString.Split(" "c)(0) & r("GPG Payback").ToString).ToArray()
+    End Function
+
+    ''' <summary>Opens a band's tab, selects an item of its lower list and clicks its Add.</summary>
+    Private Shared Sub AddRec(band As String, item As String)
+        DirectCast(C("TabControl2"), TabControl).SelectedIndex = Array.IndexOf({"Short", "Medium", "Long"}, band)
+        DirectCast(C("lb" & band & "All"), ListBox).SelectedIndex = Array.IndexOf(Items("lb" & band & "All"), item)
+        DirectCast(C("but" & band & "Add"), Button).PerformClick()
+        Harness.Pump()
+    End Sub
+
+    ''' <summary>E3i3: adds one recommendation per band.</summary>
+    Private Sub ChooseRecommendations()
+        AddRec("Short", "Review3")
+        AddRec("Medium", "Fit6")
+        AddRec("Long", "Replace25")
+    End Sub
+
+    <Fact>
+    Public Sub E3i3_ARSelect_RecommendationsByPaybackBandFromAnswers_LongBandFullAtFive_ChoiceKept()
+        NewProjectWithE1()
+        AnswerAdvisoryQuestions()
+        Assert.Equal({"Adopt0", "Review3"}, Items("lbShortAll"))
+        Assert.Equal({"Include4", "Insulate5", "Fit6", "Install6"}, Items("lbMediumAll"))
+        Assert.Equal({"Install8", "Commission10", "Replace15", "Upgrade20", "Replace25"}, Items("lbLongAll"))
+        ChooseRecommendations()
+        For Each r In Items("lbLongAll").Take(4)
+            AddRec("Long", r)
+        Next
+        Assert.False(C("butLongAdd").Enabled) ' five is the long band's limit
+        NextPage("E3i4")
+        SaveReopen("E3i3")
+        Assert.Equal({"Review3", "Fit6"}, {Items("lbShortUser").Single(), Items("lbMediumUser").Single()})
+        Assert.Equal({"Replace25", "Install8", "Commission10", "Replace15", "Upgrade20"}, Items("lbLongUser"))
+        Assert.Equal({"Adopt0", "Include4", "Insulate5", "Install6"}, Items("lbShortAll").Concat(Items("lbMediumAll")).Concat(Items("lbLongAll")))
+        Assert.False(C("butLongAdd").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub E3i4_ARCarbon_ImpactPerRecommendation_RefusesUnratedOne_ThenSummary()
+        NewProjectWithE1()
+        AnswerAdvisoryQuestions()
+        ChooseRecommendations()
+        NextPage("E3i4")
+        Pick("Combobox_LC0", 0)
+        Pick("Combobox_MC0", 2)
+        Assert.False(NextEnabled()) ' the long payback recommendation has no impact yet
+        Pick("Combobox_HC0", 1)
+        SetText("TextBox1", "Fit LED lighting")
+        Pick("ComboBox_ARec1", 2)
+        NextPage("E4")
+        SaveReopen("E3i4")
+        Assert.Equal({"HIGH", "LOW", "MEDIUM", "Fit LED lighting", "LOW"}, {T("Combobox_LC0"), T("Combobox_MC0"), T("Combobox_HC0"), T("TextBox1"), T("ComboBox_ARec1")})
+        Assert.True(NextEnabled())
+    End Sub
 End Class
