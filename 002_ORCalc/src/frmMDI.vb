@@ -80,7 +80,7 @@ Public Class frmMDI
     End Sub
 
     Public Sub UpdateInfoBar(ByVal FileLoaded As Boolean)
-        If ActiveFile Is Nothing OrElse DataLoaded = False Then
+        If ActiveFile Is Nothing OrElse Not (ActiveFile.DECCheck Or ActiveFile.ARCheck) Then
             ToolStripInfoLabel.Text = "No file loaded"
             Exit Sub
         End If
