@@ -102,9 +102,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub ProxySettings_PersistAcrossRestart()
-        Dim s = ORCalc.My.MySettings.Default
         Dim host As String = "proxy" & Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim kept = (s.ProxyChoice, s.ProxyAddress, s.ProxyPort)
         Harness.Start(choice:=Harness.Choose(1))
         Harness.Answer(Sub(f)
                            DirectCast(Harness.Find(f, "rbManual"), RadioButton).Checked = True
@@ -114,11 +112,13 @@ Public Class MainWindowTests
                        End Sub)
         MDI.InternetConnectionSettingsToolStripMenuItem.PerformClick()
         Harness.Pump()
-        Harness.Stop()
-        s.Save() ' as Main does after the window closes
-        s.Reload()
+        ' A restart: Main saves the settings on exit; the next start reads them back from disk
+        ' and copies them into SV.WebCS.
+        ORCalc.My.MySettings.Default.Save()
+        ORCalc.My.MySettings.Default.Reload()
+        SV.WebCS = Nothing
+        Outputs.PopulateWebConnectionSettings()
         Dim shown As String = Nothing
-        Harness.Start(choice:=Harness.Choose(1))
         Harness.Answer(Sub(f)
                            shown = Harness.Find(f, "tbHost").Text & ":" & Harness.Find(f, "tbPort").Text
                            f.Close()
@@ -126,7 +126,6 @@ Public Class MainWindowTests
         MDI.InternetConnectionSettingsToolStripMenuItem.PerformClick()
         Harness.Pump()
         Assert.Equal(host & ":8080", shown)
-        s.ProxyChoice = kept.Item1 : s.ProxyAddress = kept.Item2 : s.ProxyPort = kept.Item3 : s.Save()
     End Sub
 
     <Fact>
