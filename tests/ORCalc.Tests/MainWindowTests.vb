@@ -48,6 +48,7 @@ Public Class MainWindowTests
         MDI.NewToolStripMenuItem.PerformClick() ' answered by cancelling ProjectChoice
         Harness.Pump()
         Assert.Null(ActiveFile)
+        Assert.DoesNotContain(Harness.Messages, Function(m) m.Contains("save the changes")) ' nothing changed since the save
         Harness.Answer(Harness.FileDialog(file))
         MDI.OpenToolStripMenuItem.PerformClick()
         Harness.Pump()
