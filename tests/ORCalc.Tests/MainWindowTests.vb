@@ -62,7 +62,6 @@ Public Class MainWindowTests
         Harness.Stop()
         Harness.Start(args:={file})
         Assert.Equal("2 Recent Road", E1Text("TextBox_Address_Line1"))
-        E1Text("TextBox_Address_Line1") ' page stays E1
         Harness.Find(SV.meForm, "TextBox_Address_Line1").Text = "changed"
         Harness.Answer(Harness.Reply(DialogResult.No)) ' discard the change when leaving
         Harness.Answer(Harness.Choose(3)) ' File > New: AR only
