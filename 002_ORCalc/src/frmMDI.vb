@@ -42,6 +42,12 @@ Public Class frmMDI
                     sb.Append(i).Append(",")
                 Next
                 sb.Append(vbLf)
+            ElseIf TypeOf c Is ListBox Then
+                sb.Append(c.Name).Append("=")
+                For Each item As Object In CType(c, ListBox).Items
+                    sb.Append(CType(c, ListBox).GetItemText(item)).Append("|")
+                Next
+                sb.Append(vbLf)
             End If
             If c.HasChildren Then AddControlValues(c, sb)
         Next

@@ -430,6 +430,7 @@ Public Class PagesTests
         Assert.Equal({"Install8", "Commission10", "Replace15", "Upgrade20", "Replace25"}, Items("lbLongAll"))
         ChooseRecommendations()
         For Each r In Items("lbLongAll").Take(4)
+            Assert.True(C("butLongAdd").Enabled)
             AddRec("Long", r)
         Next
         Assert.False(C("butLongAdd").Enabled) ' five is the long band's limit
