@@ -182,7 +182,7 @@ Module LoadModule
                 MsgBox(errMess & vbNewLine & "Please try again.", vbCritical, "CIPS XML")
                 My.Settings.storedCIPstr = tmpCIP
                 SV.RemoveCIP()
-                doc = SV.CIPXMLDoc
+                If File.Exists(tmpCIP) Then doc = SV.CIPXMLDoc
             End If
 
         ElseIf rslt = DialogResult.Cancel And My.Settings.storedCIPstr <> "" Then
@@ -231,6 +231,7 @@ Module LoadModule
         GV.PrevCtrl = Nothing
         MDI.UpdateMDIText("")
         MDI.DisbleMenus()
+        MDI.UpdateInfoBar(False) : MDI.SetStatusText("Ready")
         If ShowChoice Then
             Dim pc As New ProjectChoice
             pc.ShowDialog(MDI)
@@ -246,6 +247,7 @@ Module LoadModule
             For Each f As Form In MDI.MdiChildren()
                 f.Close()
             Next
+            GV.PrevCtrl = Nothing
 
         End If
 

@@ -145,15 +145,22 @@ Public Class frmMDI
     End Sub
 
     ''' <summary>
-    ''' LoadArgs is set after New, so the command line is read once the window is shown.
+    ''' LoadArgs is set after New, so the command line is read once the window is shown. Posted,
+    ''' so that it runs in the window's message loop: Shown comes before ShowDialog's loop, and an
+    ''' exit then would dispose the window under it. The CIPS is checked before the first project
+    ''' is made, so that it takes the CIPS's conversion factors.
     ''' </summary>
     Private Sub frmMDI_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
-        If LoadArgs IsNot Nothing AndAlso LoadArgs.Length > 0 Then
-            LoadORC(LoadArgs(0), True)
-        Else
-            Dim pc As New ProjectChoice
-            pc.ShowDialog(Me)
-        End If
+        BeginInvoke(New MethodInvoker(Sub()
+                                          If CheckForCIP() = False Then
+                                              Application.Exit()
+                                          ElseIf LoadArgs IsNot Nothing AndAlso LoadArgs.Length > 0 Then
+                                              LoadORC(LoadArgs(0), True)
+                                          Else
+                                              Dim pc As New ProjectChoice
+                                              pc.ShowDialog(Me)
+                                          End If
+                                      End Sub))
     End Sub
 
     Private Sub frmMDI_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing

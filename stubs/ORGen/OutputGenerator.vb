@@ -202,7 +202,7 @@ Public Class OutputGenerator
             For i As Integer = 0 To Benchmark_count - 1
                 s.Line(Benchmarks(i), "TUFA " & BenchmarksTUFA(i) & " m2, special uses area " & SpecialsFloorArea(i) &
                        " m2, separable electricity " & SeparableEnergy_Electricity(i) & " kWh, separable thermal " &
-                       SeparableEnergy_Thermal(i) & " kWh, separable CO2 " & SeparableEnergy_CO2(i) & " kg")
+                       SeparableEnergy_Thermal(i) & " kWh, separable CO2 " & SeparableEnergy_CO2(i) & " t")
             Next
             s.Line("Total UFA (m2)", TotalUFA.ToString())
             s.Line("TUFA (m2)", TUFA.ToString())
@@ -216,7 +216,7 @@ Public Class OutputGenerator
             s.Line("Electric heating metered", If(ElectricHeatingMetered, "Yes", "No"))
             s.Line("Electricity factor", ElectricityFactor.ToString())
             s.Line("Relevant 365 total CO2", Relevant365TotalCO2.ToString())
-            s.Line("On-site renewables", "electricity " & TEOSR & ", heat " & THOSR & ", CO2 " & TCOSR)
+            s.Line("On-site renewables (kWh)", "electricity " & TEOSR & ", heat " & THOSR & ", cooling " & TCOSR)
             s.Line("Renewables", "fuel thermal " & RenewablesFuelThermal & ", electrical " & RenewablesElectrical)
             s.Section("Rating")
             s.Line("EED / EER", EED & " / " & EER)

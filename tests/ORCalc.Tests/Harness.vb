@@ -20,12 +20,16 @@ Public Module Harness
         End Get
     End Property
 
-    ''' <summary>Starts the main window; without args it opens ProjectChoice, answered by choice.</summary>
-    Public Sub Start(Optional args() As String = Nothing, Optional choice As Action(Of Form) = Nothing)
+    ''' <summary>
+    ''' Starts the main window; without args it opens ProjectChoice, answered by choice. With cips
+    ''' it is a first start: no CIPS is stored, and the program's question for one is answered
+    ''' with that file.
+    ''' </summary>
+    Public Sub Start(Optional args() As String = Nothing, Optional choice As Action(Of Form) = Nothing, Optional cips As String = Nothing)
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
         Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-GB")
         Messages.Clear() : Answers.Clear()
-        ORCalc.My.MySettings.Default.storedCIPstr = Path.Combine(AppDir, "Databases", "DUMMY CIPS.xml")
+        ORCalc.My.MySettings.Default.storedCIPstr = If(cips Is Nothing, Path.Combine(AppDir, "Databases", "DUMMY CIPS.xml"), "")
         SV = New SharedVar
         GV = New GUIVar
         SetFonts()
@@ -34,6 +38,7 @@ Public Module Harness
         Ticker = New Timer With {.Interval = 50}
         AddHandler Ticker.Tick, AddressOf AnswerDialogs
         Ticker.Start()
+        If cips IsNot Nothing Then Answer(Reply(DialogResult.Yes)) : Answer(FileDialog(cips)) : Answer(Reply(DialogResult.OK))
         If choice IsNot Nothing Then Answer(choice)
         MDI = New frmMDI
         MDI.LoadArgs = If(args, New String() {})

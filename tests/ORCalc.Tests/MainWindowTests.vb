@@ -35,8 +35,21 @@ Public Class MainWindowTests
     End Function
 
     <Fact>
+    Public Sub FirstStart_NotACips_EndsTheProgramWithItsMessage()
+        Dim notCips = Path.Combine(Dir, "other.xml")
+        IO.File.WriteAllText(notCips, "<Other/>")
+        Harness.Start(cips:=notCips)
+        Assert.Contains(Harness.Messages, Function(m) m.StartsWith("An error was detected in the CarbonIntensities node."))
+        Assert.Contains(Harness.Messages, Function(m) m.StartsWith("CIPS file missing or location has not been set."))
+        Assert.True(MDI.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub Start_ShowsProjectChoice_NewDecAndArOpensE1()
-        Harness.Start(choice:=Harness.Choose(1))
+        ' A first start: the CIPS located then gives the first project its conversion factors.
+        Harness.Start(choice:=Harness.Choose(1), cips:=Path.Combine(Harness.AppDir, "Databases", "DUMMY CIPS.xml"))
+        Assert.Contains(Harness.Messages, Function(m) m.StartsWith("CIPS XML located"))
+        Assert.True(ActiveFile.ConversionFactors(0).HasValue)
         Assert.True(ActiveFile.DECCheck And ActiveFile.ARCheck)
         Assert.IsType(Of Initial)(Assert.Single(MDI.MdiChildren))
         Assert.True(MDI.Eitem.Enabled And MDI.SaveAsToolStripMenuItem.Enabled)
@@ -75,6 +88,12 @@ Public Class MainWindowTests
         recent.PerformClick()
         Harness.Pump()
         Assert.Equal("2 Recent Road", E1Text("TextBox_Address_Line1"))
+        ' Nothing changed since the open; cancelling ProjectChoice leaves no file.
+        Harness.Messages.Clear()
+        MDI.NewToolStripMenuItem.PerformClick()
+        Harness.Pump()
+        Assert.DoesNotContain(Harness.Messages, Function(m) m.Contains("save the changes"))
+        Assert.Equal("Ready No file loaded", MDI.ToolStripStatusLabel.Text & " " & MDI.ToolStripInfoLabel.Text)
     End Sub
 
     <Fact>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Page E4 with the small DEC and AR file in Data: the rating it shows comes from the entered
-''' consumption, and its buttons reach the output library.
+''' consumption (its output buttons are in OutputTests).
 ''' </summary>
 Public Class SummaryTests
     Implements IDisposable
@@ -27,22 +27,6 @@ Public Class SummaryTests
         page = Assert.IsType(Of SumOut)(SV.meForm)
 
         Assert.True(CInt(page.TextBox_OpRating.Text) > CInt(first))
-    End Sub
-
-    <Fact>
-    Public Sub DraftIsSavedAndFinalIsRefused()
-        Dim page = OpenSummary()
-        Dim pdf = Path.Combine(Path.GetTempPath(), "e4-draft-" & Guid.NewGuid().ToString("N") & ".pdf")
-
-        Harness.Answer(Harness.Reply(DialogResult.OK))
-        Harness.Answer(Harness.FileDialog(pdf))
-        page.Button_DraftDEC.PerformClick() : Pump()
-        Assert.True(File.Exists(pdf), String.Join(" | ", Harness.Messages) & " " & page.Label11.Text)
-        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(File.ReadAllBytes(pdf), 0, 4))
-        File.Delete(pdf)
-
-        page.Button_Final.PerformClick() : Pump()
-        Assert.Contains(Harness.Messages, Function(m) m.StartsWith("Energy Assessor not found"))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
