@@ -131,7 +131,7 @@ Public Class OSRDataEntry
 
     End Sub
 
-    Private Sub numericTextboxKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles tbGeneration.KeyPress
+    Friend Shared Sub numericTextboxKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles tbGeneration.KeyPress
         ' Restrict keys to 0-9, '.', and control characters.
 
         ' Get the input data and current key.

@@ -466,7 +466,7 @@ Partial Public Class Initial
         End If
     End Function
 
-    Private Sub TextBox_Related_Disclosure_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextBox_Related_Disclosure_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox_Related_Disclosure.GotFocus
 
         If TextBox_Address_Line1.Enabled = False Then
             GV.LoadNow = 1

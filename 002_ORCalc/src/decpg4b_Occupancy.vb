@@ -83,7 +83,7 @@ Public Class decpg4b_Occupancy
         Next
     End Sub
 #Region "Occ_Selections"
-    Private Sub ComboBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBox1_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.GotFocus
         Me.Label11.Text = "Select the occupancy level of the office."
     End Sub
 

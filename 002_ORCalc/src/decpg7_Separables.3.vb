@@ -87,15 +87,12 @@ Partial Public Class decpg7_Separables
                             GroupBox10.Enabled = False
                     End Select
                 Else
-                    ' Calc_365 is called here for its pass over every checked fuel row, which can
-                    ' disable Next. The annual figure it returns is not used.
-                    Dim oFuel As New FuelDataEntry
-                    Calc_365(oFuel)
+                    ' The page's own check runs again, so a corrected area enables Next unless a
+                    ' fuel row is still invalid.
+                    CheckControls()
                     Select Case sender.parent.text
                         Case ActiveFile.Benchmarks(0)
-                            ' Only the edited benchmark's box and groups are re-enabled. Next
-                            ' stays as it was, so an earlier error keeps the page blocked until
-                            ' something else enables it.
+                            ' Only the edited benchmark's box and groups are re-enabled.
                             TextBox_B1_SeparableArea.Enabled = True
                             GroupBox1.Enabled = True
                             GroupBox2.Enabled = True

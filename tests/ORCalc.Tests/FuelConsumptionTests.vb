@@ -56,6 +56,8 @@ Public Class FuelConsumptionTests
         Dim page = OpenFuelPage()
         page.FuelDataEntry2.TextBoxText = "50000"
         Assert.True(page.Button_Next.Enabled, page.Label11.Text)
+        Assert.False(Harness.Typed(page.FuelDataEntry2.TextBox1, "O"c))
+        Assert.True(Harness.Typed(page.FuelDataEntry2.TextBox1, "5"c))
 
         page.FuelDataEntry2.TextBoxText = "5O000"
         Assert.False(page.Button_Next.Enabled)

@@ -99,6 +99,13 @@ Public Module Harness
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(All(c)))
     End Function
 
+    ''' <summary>Raises KeyPress on the box as a typed key does; True when the box takes the key.</summary>
+    Public Function Typed(box As Control, key As Char) As Boolean
+        Dim e As New KeyPressEventArgs(key)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {e})
+        Return Not e.Handled
+    End Function
+
     Private Sub Note(f As Form)
         Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
         If fi IsNot Nothing Then Messages.Add(CStr(fi.GetValue(f)))

@@ -39,6 +39,12 @@ Public Class SeparablesTests
         Dim page = Open(Path.GetFullPath(Path.Combine(Harness.AppDir, "..", "..", "..", "Data", "TwoBenchmarks.orc")))
         EnterElectricity(page, ActiveFile.AssessmentEndDate.Value)
         Assert.True(page.Button_Next.Enabled, String.Join(" | ", Harness.Messages))
+        ' An area at the benchmark's floor area (500) blocks the page; corrected, it is free again.
+        page.TextBox_B2_SeparableArea.Text = "500"
+        Assert.False(page.Button_Next.Enabled)
+        page.TextBox_B2_SeparableArea.Text = "100"
+        Assert.True(page.Button_Next.Enabled)
+        Assert.True(ActiveFile.p_SepConsumption)
 
         page.Button_Next.PerformClick() : Pump()
         Assert.IsType(Of decpg8_OnSite_Renewables)(SV.meForm)
