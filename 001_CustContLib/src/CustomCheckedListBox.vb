@@ -99,6 +99,7 @@ Public Class CustomCheckedListBox
     Protected Overrides Sub OnDrawItem(ie As DrawItemEventArgs)
         ' Every item must be a DataRowView with a CHECKED column, or this cast and the lookups
         ' below throw.
+        If ie.Index < 0 Then Exit Sub
         Dim dr As DataRowView = DirectCast(Me.Items(ie.Index), DataRowView)
 
         ' A DBNull or the value "False" counts as unchecked; any other value counts as checked.
@@ -129,9 +130,9 @@ Public Class CustomCheckedListBox
         r.X += 15
 
         r.Y = 0
-        ' Y is the sum of the recorded heights of all earlier items. With each at 15, item 3
-        ' starts at 45.
-        For i As Integer = 0 To ie.Index - 1 Step 1
+        ' Y is the sum of the recorded heights of the earlier items from the top visible one. With
+        ' each at 15 and no scrolling, item 3 starts at 45.
+        For i As Integer = Me.TopIndex To ie.Index - 1 Step 1
             r.Y += _heights(i)
         Next
 
@@ -191,11 +192,12 @@ Public Class CustomCheckedListBox
                 s = GetItemText(Items(ie.Index))
             End If
 
-            Dim sf As New StringFormat()
-            sf.LineAlignment = StringAlignment.Center
+            Using sf As New StringFormat()
+                sf.LineAlignment = StringAlignment.Center
 
-            r.Inflate(-3, 0)
-            ie.Graphics.DrawString(s, Me.Font, brText, CType(r, RectangleF), sf)
+                r.Inflate(-3, 0)
+                ie.Graphics.DrawString(s, Me.Font, brText, CType(r, RectangleF), sf)
+            End Using
         End Using
 
         'draw focus rectangle
