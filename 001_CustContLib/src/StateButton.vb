@@ -12,6 +12,7 @@ Public Class StateButton : Inherits Button
     End Get
     Set(value As Image)
       DisabledImg = value
+      SetImage()
     End Set
   End Property
 
@@ -22,6 +23,7 @@ Public Class StateButton : Inherits Button
     End Get
     Set(value As Image)
       DefaultImg = value
+      SetImage()
     End Set
   End Property
 
