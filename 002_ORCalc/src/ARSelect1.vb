@@ -164,6 +164,11 @@ Public Class ARSelect1
                     iter2 = iter2 + 1
                 Next
 
+                ' Removing the last string leaves iter short of index, so it is read here.
+                If index = tempImp.Length Then
+                    strRemove = ImpactArr(index)
+                End If
+
             Else
                 'Insert
 
@@ -315,6 +320,7 @@ Public Class ARSelect1
 
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Recommendations", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 
@@ -385,7 +391,7 @@ Public Class ARSelect1
                 If lbUpper.Items.Count >= 15 Then
                     butShortAdd.Enabled = False
                     While (lbUpper.Items.Count > 15)
-                        lbLower.Items.RemoveAt(lbUpper.Items.Count - 1)
+                        transferSet.Rows.RemoveAt(lbUpper.Items.Count - 1)
                     End While
                 End If
 
@@ -396,7 +402,7 @@ Public Class ARSelect1
                 If lbUpper.Items.Count >= 10 Then
                     butMediumAdd.Enabled = False
                     While (lbUpper.Items.Count > 10)
-                        lbLower.Items.RemoveAt(lbUpper.Items.Count - 1)
+                        transferSet.Rows.RemoveAt(lbUpper.Items.Count - 1)
                     End While
                 End If
 
@@ -406,7 +412,7 @@ Public Class ARSelect1
                 If lbUpper.Items.Count >= 5 Then
                     butLongAdd.Enabled = False
                     While (lbUpper.Items.Count > 5)
-                        lbLower.Items.RemoveAt(lbUpper.Items.Count - 1)
+                        transferSet.Rows.RemoveAt(lbUpper.Items.Count - 1)
                     End While
                 End If
 
@@ -554,6 +560,7 @@ Public Class ARSelect1
     Dim DragStarted As Boolean = False
     Dim FromLower As Boolean
     Dim ToLower As Boolean
+    Dim DragSource As ListBox
 
     'This is where the drag from an upper listbox starts
     Private Sub UpperListBoxes_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles lbMediumUser.MouseDown, lbLongUser.MouseDown, lbShortUser.MouseDown
@@ -566,9 +573,11 @@ Public Class ARSelect1
         If index <> -1 Then
             FromLower = False
             DragStarted = True
+            DragSource = senderListBox
 
             ' The item index travels as text; the drop handlers read it back with CInt.
             senderListBox.DoDragDrop(index.ToString, DragDropEffects.Move)
+            DragStarted = False
         End If
     End Sub
 
@@ -584,15 +593,18 @@ Public Class ARSelect1
         If index <> -1 Then
             FromLower = True
             DragStarted = True
+            DragSource = senderListBox
 
             senderListBox.DoDragDrop(index.ToString, DragDropEffects.Move)
+            DragStarted = False
         End If
     End Sub
 
     'The drop condition for the upper list boxes
     Private Sub UpperListBoxes_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lbMediumUser.DragOver, lbShortUser.DragOver, lbLongUser.DragOver
-        ' Text dragged in from outside these lists is refused because DragStarted is False.
-        If DragStarted Then
+        ' Text dragged in from outside these lists is refused because DragStarted is False, and a
+        ' row from another band because it did not start in this list or its Tag partner.
+        If DragStarted And (DragSource Is sender Or DragSource Is sender.Tag) Then
             If e.Data.GetDataPresent(DataFormats.Text) Then
                 e.Effect = DragDropEffects.Move
             End If
@@ -603,7 +615,7 @@ Public Class ARSelect1
 
     'The drop condition, disallow dropping an item from a lower listbox onto the same lower list box
     Private Sub LowerListBoxes_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles lbMediumAll.DragOver, lbShortAll.DragOver, lbLongAll.DragOver
-        If DragStarted Then
+        If DragStarted And DragSource Is sender.Tag Then
             If e.Data.GetDataPresent(DataFormats.Text) Then
                 'Don't allow dropping an item from the bottom listbox onto the same bottom listbox
                 If FromLower Then
