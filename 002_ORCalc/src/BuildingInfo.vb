@@ -77,8 +77,8 @@ Public Class BuildingInfo
             Dim DECInfo(12) As String
             DECInfo = ImpXML(DECInfo)
 
-            ' Nothing means the load threw and the error has already been shown; nothing on the
-            ' page is changed.
+            ' Nothing means the dialog was cancelled, or the load threw and the error has already
+            ' been shown; nothing on the page is changed.
             If DECInfo IsNot Nothing Then
                 ' A one-element array is an error marker from ImpXMLData, not data.
                 If DECInfo.Length = 1 Then
@@ -133,7 +133,7 @@ Public Class BuildingInfo
         Return str
     End Function
     ''' <summary>
-    ''' Cancelling the dialog returns the array unchanged. Any exception from parsing shows one
+    ''' Cancelling the dialog returns Nothing. Any exception from parsing shows one
     ''' error box and returns Nothing.
     ''' </summary>
     Private Function ImpXML(ByVal s() As String)
@@ -147,8 +147,9 @@ Public Class BuildingInfo
                 Cursor.Current = Cursors.WaitCursor
                 s = ImpXMLData(OpenAFD.FileName, s)
                 Cursor.Current = Cursors.Default
+                Return s
             End If
-            Return s
+            Return Nothing
         Catch E As Exception
             MsgBox("There was an error loading the file. Please specify a valid DEC file and retry.", MsgBoxStyle.Critical, "OR Calculation Software")
             Return Nothing
@@ -202,8 +203,9 @@ Public Class BuildingInfo
                     Dim ESType As Integer
                     ' Without an Energy-Type element, the type is taken from the first five
                     ' characters of the name. Names matching none of the cases keep type 0.
-                    If doc.SelectNodes("//CEPC:Energy-Source[CEPC:Name='" + ESName + "']/CEPC:Energy-Type", xmlnsManager).Count > 0 Then
-                        ESType = CInt(doc.SelectNodes("//CEPC:Energy-Source/CEPC:Energy-Type", xmlnsManager)(i).InnerText)
+                    Dim ESTypeNode As XmlNode = doc.SelectNodes("//CEPC:Energy-Source/CEPC:Name", xmlnsManager)(i).ParentNode.SelectSingleNode("CEPC:Energy-Type", xmlnsManager)
+                    If ESTypeNode IsNot Nothing Then
+                        ESType = CInt(ESTypeNode.InnerText)
                     Else
                         Select Case Strings.Left(ESName, 5)
                             Case "Type1"
@@ -334,7 +336,7 @@ Public Class BuildingInfo
                 Next
             End If
         Else
-            If doc.SelectNodes("//CEPC:Report[CEPC:Report-Header/CEPC:Report-Type='2']", xmlnsManager).Count > 0 Then
+            If doc.SelectNodes("//ns1:Report[CEPC:Report-Header/CEPC:Report-Type='2']", xmlnsManager).Count > 0 Then
                 ' ReDim without Preserve discards the slots, so only the one-element marker
                 ' reaches the caller.
                 ReDim s(0)
@@ -501,6 +503,7 @@ Public Class BuildingInfo
         If ComboBox_FuelType_1.SelectedIndex < 12 And ComboBox_FuelType_1.SelectedIndex > -1 And TextBox_Fuel_Qty1.Text <> "" Then BF1_2 = True
         If (ComboBox_FuelType_1.SelectedIndex < 12 And ComboBox_FuelType_1.SelectedIndex > -1 And TextBox_Fuel_Qty1.Text = "") Or (ComboBox_FuelType_2.SelectedIndex < 12 And ComboBox_FuelType_2.SelectedIndex > -1 And TextBox_Fuel_Qty2.Text = "") Or (ComboBox_FuelType_3.SelectedIndex < 12 And ComboBox_FuelType_3.SelectedIndex > -1 And TextBox_Fuel_Qty3.Text = "") Then
             BF1_2 = False
+            GoTo DisCon
         End If
         If BF1_2 Then BF1_2_OK = True
         If Trim(TextBox_AR_Benchmarks.Text) <> "" Then SuggCheck = True
