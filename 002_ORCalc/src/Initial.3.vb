@@ -419,13 +419,17 @@ Partial Public Class Initial
                 Label_Comment.Text = "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits."
 
             Else
-                ' When the length is 10 but the format fails, the error set while shorter stays in
-                ' place.
+                ' When the length is 10 but the format fails, the error is set as for a wrong
+                ' length.
                 If CheckAssessorNumberFormat() Then
                     MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "")
                     Label_Comment.Text = ""
                     Label_Comment.ForeColor = Color.Black
 
+                Else
+                    MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits.")
+                    Label_Comment.ForeColor = Color.Red
+                    Label_Comment.Text = "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits."
                 End If
             End If
 
