@@ -157,7 +157,7 @@ Partial Public Class Initial
         Else
             Try
                 ' Only a fully typed mask (10 characters) is checked. A text that IsDate accepts
-                ' but CDate cannot convert ends in the empty Catch with step 19 unchanged.
+                ' but CDate cannot convert ends in the Catch, which clears step 19 and reports it.
                 If MaskedTextBox_Nominated_Date.Text.Length = "10" And IsDate(CDate(MaskedTextBox_Nominated_Date.Text)) Then
                     Label_Comment.ForeColor = Color.Black
                     ' Step 19 is marked complete before the range check. Resetting the text to the
@@ -181,6 +181,9 @@ Partial Public Class Initial
                 End If
 
             Catch ex As Exception
+                control_count(19) = False
+                Enable_Controls_Pg1(control_count, False)
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Data Exception")
             End Try
         End If
     End Sub
@@ -273,6 +276,7 @@ Partial Public Class Initial
                 ActiveFile.SpecialsFloorArea(0) = Decimal.Zero
                 ActiveFile.SpecialsFloorArea(1) = Decimal.Zero
                 ActiveFile.SpecialsFloorArea(2) = Decimal.Zero
+                ActiveFile.SpecialsFloorArea(3) = Decimal.Zero
                 ActiveFile.SpecialsFloorArea(4) = Decimal.Zero
                 ActiveFile.ThermalConsumption = Nothing
                 ActiveFile.ThermalStartDate = Nothing
