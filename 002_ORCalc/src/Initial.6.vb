@@ -65,6 +65,8 @@ Partial Public Class Initial
                             StartDate = newDate
                             'Combine with previous write to check that both can write
                             Get_DD_Dates = Get_DD_Dates And bReturnValue
+                        Else
+                            Get_DD_Dates = False
                         End If
                     End If
                 Catch ex As Exception
