@@ -100,13 +100,13 @@ Partial Public Class Initial
         ' Report dates are reset to today on every upload, so saving again moves them forward.
         ActiveFile.ARNominatedDate = Date.Now
         ActiveFile.ARIssueDate = Date.Now
-        ' Both halves test the current year, so this branch is taken on every date in a leap year.
-        ' 10 Jan 2024 + 364 days gives 8 Jan 2025, then + 6 years gives 8 Jan 2031.
-        If (DateTime.IsLeapYear(Date.Now.Year) And Date.Now.Month < 3) Or (DateTime.IsLeapYear(Date.Now.Year) And Date.Now.Month > 2) Then
-            ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Day, 364, ActiveFile.ARNominatedDate) 'Adding one year on is not the same as 365 days if you add 365 days after a leap year!
+        ' Gives the day before the one-year anniversary, then adds 6 years.
+        ' 10 Jan 2024 + 365 days gives 9 Jan 2025, then + 6 years gives 9 Jan 2031.
+        If (DateTime.IsLeapYear(Date.Now.Year) And Date.Now.Month < 3) Or (DateTime.IsLeapYear(Date.Now.Year + 1) And Date.Now.Month > 2) Then
+            ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Day, 365, ActiveFile.ARNominatedDate) 'Adding one year on is not the same as 365 days if you add 365 days after a leap year!
             ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Year, 6, ActiveFile.ARValidUntil)
         Else
-            ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Day, 365, ActiveFile.ARNominatedDate) 'Adding one year on is not the same as 365 days if you add 365 days before a leap year!
+            ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Day, 364, ActiveFile.ARNominatedDate) 'Adding one year on is not the same as 365 days if you add 365 days before a leap year!
             ActiveFile.ARValidUntil = DateAddWithNullCheck(DateInterval.Year, 6, ActiveFile.ARValidUntil)
         End If
 
@@ -187,7 +187,7 @@ Partial Public Class Initial
         Else
             ' Values of exactly 999 and -999 pass. The red message here replaces the black label
             ' set above.
-            If CDbl(TextBox_EPC.Text) > 999 Or CDbl(TextBox_EPC.Text) < -999 Then
+            If Not IsNumeric(TextBox_EPC.Text) OrElse CDbl(TextBox_EPC.Text) > 999 OrElse CDbl(TextBox_EPC.Text) < -999 Then
                 Label_Comment.ForeColor = Color.Red
                 Label_Comment.Text = "Asset Rating must be > -999 and < 999"
                 control_count(21) = False
