@@ -134,9 +134,9 @@ Namespace MRU
 
         Private Sub OnOwnerClosing(ByVal sender As Object, ByVal e As CancelEventArgs)
             Try
-                If mruList.Count > 0 Then
-                    If RecentFiles IsNot Nothing Then
-                        RecentFiles.Clear()
+                If RecentFiles IsNot Nothing Then
+                    RecentFiles.Clear()
+                    If mruList.Count > 0 Then
                         For Each f As String In mruList
                             RecentFiles.Add(f)
                         Next
@@ -256,6 +256,7 @@ Module XML_Functions
                 CheckHashOk = HashStatus.Bad
             End If
         Catch ex As Exception
+            CheckHashOk = HashStatus.Bad
         End Try
     End Function
 
@@ -283,6 +284,7 @@ Module XML_Functions
         End If
         nodelist = xmldoc.SelectNodes(strNodePath, nsp)
         node.InnerText = HashIdentifier & GenerateXmlNodesHash(nodelist, FMPassword)
+        Return True
     End Function
 
     Private Function GetHashNode(ByVal xmldoc As XmlDocument, ByVal CommentIdentifier As String, ByVal nsp As XmlNamespaceManager) As XmlNode
@@ -301,7 +303,7 @@ Module XML_Functions
     Public Function GenerateXmlNodesHash(ByVal NodesToHash As XmlNodeList, ByVal StrPassword As String) As String
         Dim xmlAsString As String = ""
 
-        If (NodesToHash Is Nothing) AndAlso (NodesToHash.Count = 0) Then
+        If (NodesToHash Is Nothing) OrElse (NodesToHash.Count = 0) Then
             GenerateXmlNodesHash = "Error"
             Throw New Exception("No nodes available for Hashing")
         End If
@@ -480,17 +482,17 @@ Module XML_Functions
         un = Nothing
         For Each w As String In Split(s, " ")
             If un IsNot Nothing Then
-                un &= " " & UCase(Left(w, 1)) & LCase(Right(w, w.Length - 1))
+                un &= " " & UCase(Left(w, 1)) & LCase(Mid(w, 2))
             Else
-                un = UCase(Left(w, 1)) & LCase(Right(w, w.Length - 1))
+                un = UCase(Left(w, 1)) & LCase(Mid(w, 2))
             End If
         Next
         fn = Nothing
         For Each w As String In Split(un, "-")
             If fn IsNot Nothing Then
-                fn &= "-" & UCase(Left(w, 1)) & Right(w, w.Length - 1)
+                fn &= "-" & UCase(Left(w, 1)) & Mid(w, 2)
             Else
-                fn = UCase(Left(w, 1)) & Right(w, w.Length - 1)
+                fn = UCase(Left(w, 1)) & Mid(w, 2)
             End If
         Next
         Return fn
