@@ -229,6 +229,7 @@ Partial Friend Class ORCFile
                         m_BuildingInfo = True
                     Else
                         m_BuildingInfo = False
+                        Exit For
                     End If
                 End If
             Next
