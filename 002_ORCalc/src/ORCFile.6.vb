@@ -152,8 +152,7 @@ Partial Friend Class ORCFile
 
     ''' <summary>
     ''' Writes one lodgement request holding a DEC report, an AR report, or both in that order. Any
-    ''' exception is caught and discarded, so the caller gets no signal and the writer may hold a
-    ''' partial document.
+    ''' exception is passed on to the caller, and the writer may then hold a partial document.
     ''' </summary>
     Public Sub WriteXML(ByVal writer As XmlTextWriter, ByVal SaveType As Outputs.ORCType, ByVal FinalVersionXML As Boolean)
         Try
@@ -171,6 +170,7 @@ Partial Friend Class ORCFile
 
             WriteXMLFooter(writer)
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -196,12 +196,13 @@ Partial Friend Class ORCFile
             writer.WriteElementString("CS:Timestamp", Date.Now.ToString("o"))
             writer.WriteEndElement()
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
     ''' <summary>
-    ''' Writes one ns1:Report. An exception part-way through is discarded and leaves its elements
-    ''' unclosed.
+    ''' Writes one ns1:Report. An exception part-way through is passed on to the caller and leaves
+    ''' its elements unclosed.
     ''' </summary>
     Private Sub WriteReport(ByVal writer As XmlTextWriter, ByVal SaveType As Outputs.ORCType, ByVal FinalVersionXML As Boolean)
         Try
@@ -338,6 +339,7 @@ Partial Friend Class ORCFile
 
             writer.WriteEndElement() 'Report
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
