@@ -59,7 +59,9 @@ Partial Friend Class ORCFile
         'end DEC Annual Energy Summary
         writer.WriteEndElement()
 
-        writer.WriteElementString("CEPC:DEC-Status", Me.DECStatus.Value)
+        If (Me.DECStatus IsNot Nothing) Then
+            writer.WriteElementString("CEPC:DEC-Status", Me.DECStatus.Value)
+        End If
         If (Me.DECTransactionTypeNum IsNot Nothing) Then
             writer.WriteElementString("CEPC:Reason-Type", Me.DECTransactionTypeNum.Value)
         End If
@@ -567,7 +569,11 @@ Partial Friend Class ORCFile
             End If
             LDDAv += XML_Functions.getNodeText("CIP:Heating/CIP:Year[@CIP:value='" & y & "']/CIP:Month[@CIP:value='" & m & "']", DDNodeList, DDNamespaceManager)
         Next
-        LDD = LDDAv + LDDPartSM + LDDPartLM
+        If EndDate.Year = StartDate.Year AndAlso EndDate.Month = StartDate.Month Then
+            LDD = LDDSM * (EndDate.Day - StartDate.Day + 1) / Days
+        Else
+            LDD = LDDAv + LDDPartSM + LDDPartLM
+        End If
         Return LDD
     End Function
 #End Region
