@@ -54,6 +54,11 @@ Partial Friend Class ORCFile
             ' This is the number of whole months strictly between the start month and the end
             ' month. March to June gives 2 (April and May).
             i = (EDateC.Month - SDateC.Month - 1)
+            ' When the period starts and ends in one month, both part months cover that same
+            ' month, so one whole month of degree days is taken off.
+            If EDateC.Month = SDateC.Month Then
+                Common_End_Prev_Month = Common_End_Prev_Month - DD_End_Month
+            End If
         ElseIf EDateC.Year - SDateC.Year = 1 Then
             i = (12 + EDateC.Month - SDateC.Month - 1)
         ElseIf EDateC.Year - SDateC.Year = 2 Then
@@ -87,6 +92,9 @@ Partial Friend Class ORCFile
         Start_Year = AssessmentSDate.Year
         If Assessment_End_Date_Minus1.Year = AssessmentSDate.Year Then
             i = (Assessment_End_Date_Minus1.Month - AssessmentSDate.Month - 1)
+            If Assessment_End_Date_Minus1.Month = AssessmentSDate.Month Then
+                Common_DD_End_Prev_Month = Common_DD_End_Prev_Month - DateCon_SDA_Month
+            End If
         ElseIf Assessment_End_Date_Minus1.Year > AssessmentSDate.Year Then
             i = (12 + Assessment_End_Date_Minus1.Month - AssessmentSDate.Month - 1)
         End If
