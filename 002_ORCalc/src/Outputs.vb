@@ -347,14 +347,15 @@ Friend Class Outputter
             RaiseEvent SetStatusText("Outputs Complete")
 
         Catch ex As Exception
-
+            MessageBox.Show(GetSecurityErrorMessage(810) & vbCrLf & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            RaiseEvent FinishProgressBar()
         End Try
 
     End Sub
 
     ''' <summary>
-    ''' TheFile is serialised to memory and parsed back into a document. Any failure returns
-    ''' Nothing instead of throwing.
+    ''' TheFile is serialised to memory and parsed back into a document. Any failure is
+    ''' passed on to the caller.
     ''' </summary>
     Private Function WriteXMLtoXMLDoc(TheFile As ORCFile,
                                           TheRegDate As Date,
@@ -387,7 +388,7 @@ Friend Class Outputter
             Return doc
 
         Catch ex As Exception
-            WriteXMLtoXMLDoc = Nothing
+            Throw
         End Try
 
     End Function
