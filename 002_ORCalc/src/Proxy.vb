@@ -87,6 +87,7 @@ Public Class Proxy
             If MsgBox("Do you want to continue with the following Assessor Number: " & ActiveFile.CertificateNumber, vbYesNo, "OR Calculation Software") = vbYes Then
                 Dim frm As New frmNoConnection
                 frm.ShowDialog()
+                frm.Dispose()
                 frm = Nothing
                 UpdateReaDate()
             End If
