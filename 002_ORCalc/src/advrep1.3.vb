@@ -114,6 +114,7 @@ Partial Public Class advrep1
                     NewARtlp(N).Controls.Add(NewARddl(N))
                     NewARddl(N).Width = 680
                     Dim g As Graphics = NewARddl(N).CreateGraphics()
+                    g.Dispose()
                     Dim Font As Font = NewARddl(N).Font
                     ' Starts with no choice, which ChkCtl reports as incomplete.
                     NewARddl(N).SelectedIndex = -1
@@ -405,6 +406,7 @@ Partial Public Class advrep1
             Next x2
             dTable.Rows.Add(ddRow)
         Next x1
+        g.Dispose()
         dTable.DefaultView.Sort = "Answer"
         ' Binding the table shows its sorted DefaultView, so items are DataRowView objects, which
         ' ChkCtl relies on.
