@@ -191,7 +191,7 @@ Public Class dec_AC_Survey
         'update data values
         ActiveFile.ACSurvey(0) = ComboBox1.SelectedItem
         ' This rounds to whole kW using banker's rounding, so 12.5 becomes 12 and 13.5 becomes 14.
-        If TextBox1.Enabled Then ActiveFile.ACSurvey(1) = Decimal.Round(CDec(TextBox1.Text), 0) Else ActiveFile.ACSurvey(1) = Nothing
+        If TextBox1.Enabled AndAlso TextBox1.Text <> "" Then ActiveFile.ACSurvey(1) = Decimal.Round(CDec(TextBox1.Text), 0) Else ActiveFile.ACSurvey(1) = Nothing
         If ComboBox3.SelectedIndex > -1 Then ActiveFile.ACSurvey(2) = ComboBox3.SelectedIndex + 1 Else ActiveFile.ACSurvey(2) = Nothing
         If ComboBox4.SelectedIndex > -1 Then ActiveFile.ACSurvey(3) = ComboBox4.SelectedIndex + 1 Else ActiveFile.ACSurvey(3) = Nothing
         Return False
