@@ -32,8 +32,9 @@ Public Class decpg1_Benchmarks
         LoadModule.ActiveFile.Bmark_Count()
 
         If LoadModule.ActiveFile.Benchmark_count > 0 Then
-            ' This is a snapshot of the categories at load time, joined with "; ". NodeClick and
-            ' DataUpload compare against it to spot new categories and to move existing data.
+            ' This is a snapshot of the categories at load time, and after each DataUpload, joined
+            ' with "; ". NodeClick and DataUpload compare against it to spot new categories and to
+            ' move existing data.
             oldBMarkStr = LoadModule.ActiveFile.Benchmarks(0)
             For i% = 1 To LoadModule.ActiveFile.Benchmark_count - 1
                 oldBMarkStr = oldBMarkStr & "; " & LoadModule.ActiveFile.Benchmarks(i)
@@ -641,6 +642,8 @@ Public Class decpg1_Benchmarks
             End If
         Next
 
+
+        oldBMarkStr = tmpEnterdBMarks
 
         Dim BuildCat(4) As String
         ReDim tempBmks(-1)
