@@ -64,7 +64,7 @@ Partial Public Class decpg2_Floor_Area
             e.Handled = Not IsNumeric(tb.Text & e.KeyChar)
         ElseIf e.KeyChar = "." Then
             'Allow overwrite of value if full text is selected
-            If Not (tb.SelectedText = "." Or IsNumeric(tb.Text & e.KeyChar)) Then
+            If Not (tb.SelectedText = "." Or (tb.SelectionLength > 0 And tb.SelectionLength = tb.Text.Length) Or IsNumeric(tb.Text & e.KeyChar)) Then
                 e.Handled = True
             End If
         Else
@@ -132,34 +132,34 @@ Partial Public Class decpg2_Floor_Area
         'Now check the unconditioned area type information is correct
         'Area type - must not be blank if there is data in the area text box
         'or vice versa
-        If (TextBox_AreaType1.Text <> "" And TextBox_UnConditionedArea_1.Text = "") Or (TextBox_AreaType1.Text = "" And TextBox_UnConditionedArea_1.Text <> "") Then
+        If (TextBox_AreaType1.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_1.Text)) Or (TextBox_AreaType1.Text = "" And TextBox_UnConditionedArea_1.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType2.Text <> "" And TextBox_UnConditionedArea_2.Text = "") Or (TextBox_AreaType2.Text = "" And TextBox_UnConditionedArea_2.Text <> "") Then
+        If (TextBox_AreaType2.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_2.Text)) Or (TextBox_AreaType2.Text = "" And TextBox_UnConditionedArea_2.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType3.Text <> "" And TextBox_UnConditionedArea_3.Text = "") Or (TextBox_AreaType3.Text = "" And TextBox_UnConditionedArea_3.Text <> "") Then
+        If (TextBox_AreaType3.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_3.Text)) Or (TextBox_AreaType3.Text = "" And TextBox_UnConditionedArea_3.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType4.Text <> "" And TextBox_UnConditionedArea_4.Text = "") Or (TextBox_AreaType4.Text = "" And TextBox_UnConditionedArea_4.Text <> "") Then
+        If (TextBox_AreaType4.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_4.Text)) Or (TextBox_AreaType4.Text = "" And TextBox_UnConditionedArea_4.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType5.Text <> "" And TextBox_UnConditionedArea_5.Text = "") Or (TextBox_AreaType5.Text = "" And TextBox_UnConditionedArea_5.Text <> "") Then
+        If (TextBox_AreaType5.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_5.Text)) Or (TextBox_AreaType5.Text = "" And TextBox_UnConditionedArea_5.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType6.Text <> "" And TextBox_UnConditionedArea_6.Text = "") Or (TextBox_AreaType6.Text = "" And TextBox_UnConditionedArea_6.Text <> "") Then
+        If (TextBox_AreaType6.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_6.Text)) Or (TextBox_AreaType6.Text = "" And TextBox_UnConditionedArea_6.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType7.Text <> "" And TextBox_UnConditionedArea_7.Text = "") Or (TextBox_AreaType7.Text = "" And TextBox_UnConditionedArea_7.Text <> "") Then
+        If (TextBox_AreaType7.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_7.Text)) Or (TextBox_AreaType7.Text = "" And TextBox_UnConditionedArea_7.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType8.Text <> "" And TextBox_UnConditionedArea_8.Text = "") Or (TextBox_AreaType8.Text = "" And TextBox_UnConditionedArea_8.Text <> "") Then
+        If (TextBox_AreaType8.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_8.Text)) Or (TextBox_AreaType8.Text = "" And TextBox_UnConditionedArea_8.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType9.Text <> "" And TextBox_UnConditionedArea_9.Text = "") Or (TextBox_AreaType9.Text = "" And TextBox_UnConditionedArea_9.Text <> "") Then
+        If (TextBox_AreaType9.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_9.Text)) Or (TextBox_AreaType9.Text = "" And TextBox_UnConditionedArea_9.Text <> "") Then
             b_OK = False
         End If
-        If (TextBox_AreaType10.Text <> "" And TextBox_UnConditionedArea_10.Text = "") Or (TextBox_AreaType10.Text = "" And TextBox_UnConditionedArea_10.Text <> "") Then
+        If (TextBox_AreaType10.Text <> "" And Not IsNumeric(TextBox_UnConditionedArea_10.Text)) Or (TextBox_AreaType10.Text = "" And TextBox_UnConditionedArea_10.Text <> "") Then
             b_OK = False
         End If
 
