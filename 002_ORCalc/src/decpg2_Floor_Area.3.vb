@@ -129,6 +129,7 @@ Partial Public Class decpg2_Floor_Area
         With ActiveFile
 
             'Update Object
+            Try
             'Benchmark 1
             If TabPage1.Text <> "Benchmark 1" Then
                 .AreaMetric(0) = ComboBox1.SelectedItem
@@ -165,6 +166,9 @@ Partial Public Class decpg2_Floor_Area
                 If TextBox_Area5.Text = "" Then .BenchmarksFloorArea(4) = Nothing Else .BenchmarksFloorArea(4) = TextBox_Area5.Text
                 If TextBox_Tufa5.Text = "" Then .BenchmarksTUFA(4) = Nothing Else .BenchmarksTUFA(4) = TextBox_Tufa5.Text
             End If
+            Catch ex As InvalidCastException
+                Return True
+            End Try
 
             ' This runs after all five benchmark areas are stored so it sees this screen's values,
             ' and before the unconditioned areas are read.
@@ -202,7 +206,7 @@ Partial Public Class decpg2_Floor_Area
 
         End With
 
-        ' This always returns False, so this page never reports an error to its caller.
+        ' This returns False once all screen values have been stored.
         Return False
     End Function
 
