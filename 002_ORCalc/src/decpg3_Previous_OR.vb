@@ -138,14 +138,15 @@ Public Class decpg3_Previous_OR
                     Dim msgForm As New Form()
 
                     TB.Text = "Previous 1 OR Additional Information (Year-Month-Day):" & ControlChars.CrLf & ControlChars.CrLf
-                    TB.AppendText(AddTab(s(5)) & vbCrLf)
+                    If s(5) <> "0" Then TB.AppendText(AddTab(s(5)) & vbCrLf)
                     For i As Integer = 6 To s.Length - 1
                         TB.AppendText(AddTab(s(i)) & vbCrLf)
                     Next
 
                     TB.Multiline = True
                     TB.WordWrap = False
-                    TB.Font = New Font("Courier New", 10, FontStyle.Regular)
+                    Dim tbFont As New Font("Courier New", 10, FontStyle.Regular)
+                    TB.Font = tbFont
 
                     TB.Height = TextRenderer.MeasureText(TB.Text, TB.Font).Height + 10
                     TB.Width = MeasureLongestLineWidth(TB.Text, TB.Font) + 10
@@ -175,6 +176,8 @@ Public Class decpg3_Previous_OR
                     OKbutton.Location = New Point(msgForm.ClientSize.Width - OKbutton.Width - 12, TB.Bottom + 12)
                     msgForm.Controls.Add(OKbutton)
                     msgForm.ShowDialog()
+                    msgForm.Dispose()
+                    tbFont.Dispose()
 
                 End If
             Catch ex As Exception
@@ -308,7 +311,6 @@ Public Class decpg3_Previous_OR
     Private Sub ImpXMLData(ByVal filepath As String, ByRef s() As String, ByVal year1 As Boolean)
 
         Dim xDocument As New XmlDocument
-        xDocument.Load(filepath)
 
         Dim ns = New XmlNamespaceManager(xDocument.NameTable)
         ns.AddNamespace("CEPC", "DCLG-CEPC")
@@ -321,6 +323,8 @@ Public Class decpg3_Previous_OR
         Dim WarnMsg As String = Nothing
 
         Try
+            ' A file that is not well-formed XML is reported by the Catch below.
+            xDocument.Load(filepath)
             Dim xdecNode As XmlNode = Nothing
             Dim RNodes As XmlNodeList = xDocument.SelectNodes("//ns1:Report", ns)
             If RNodes.Count < 1 Then
@@ -358,26 +362,26 @@ Public Class decpg3_Previous_OR
 
                     ' Status 0 and 1 are imported; any other status is rejected as EPC-only below.
                     If DECType = 0 Or DECType = 1 Then
-                        ' Paths starting with "//" search the whole document from its root, not
-                        ' just xdecNode, so the first match in document order is taken.
-                        s(0) = xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Nominated-Date", ns).Item(0).InnerText
-                        s(1) = xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Energy-Rating", ns).Item(0).InnerText
-                        If xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Electricity-CO2", ns).Count > 0 Then
+                        ' Paths starting with ".//" search only below xdecNode, so the first match
+                        ' within the selected report is taken.
+                        s(0) = xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Nominated-Date", ns).Item(0).InnerText
+                        s(1) = xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Energy-Rating", ns).Item(0).InnerText
+                        If xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Electricity-CO2", ns).Count > 0 Then
                             ' CInt rounds to the nearest whole number, with halves going to even,
                             ' so "12.5" is stored as 12 and "13.5" as 14. A non-numeric value
                             ' throws and is reported by the Catch below.
-                            s(2) = CInt(xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Electricity-CO2", ns).Item(0).InnerText)
+                            s(2) = CInt(xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Electricity-CO2", ns).Item(0).InnerText)
                         Else
                             s(2) = 0
                         End If
-                        If xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Heating-CO2", ns).Count > 0 Then
-                            s(3) = CInt(xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Heating-CO2", ns).Item(0).InnerText)
+                        If xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Heating-CO2", ns).Count > 0 Then
+                            s(3) = CInt(xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Heating-CO2", ns).Item(0).InnerText)
                         Else
                             s(3) = 0
                         End If
 
-                        If xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Renewables-CO2", ns).Count > 0 Then
-                            s(4) = CInt(xdecNode.SelectNodes("//CEPC:This-Assessment/CEPC:Renewables-CO2", ns).Item(0).InnerText)
+                        If xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Renewables-CO2", ns).Count > 0 Then
+                            s(4) = CInt(xdecNode.SelectNodes(".//CEPC:This-Assessment/CEPC:Renewables-CO2", ns).Item(0).InnerText)
                         Else
                             s(4) = 0
                         End If
@@ -385,24 +389,24 @@ Public Class decpg3_Previous_OR
 
                         If DECType = 0 Then
                             If year1 Then
-                                If xdecNode.SelectNodes("//CEPC:OR-Assessment-Start-Date", ns).Count > 0 And xdecNode.SelectNodes("//CEPC:OR-Assessment-End-Date", ns).Count > 0 Then
-                                    s(5) = "Assessment Period: " & xdecNode.SelectNodes("//CEPC:OR-Assessment-Start-Date", ns).Item(0).InnerText & " - " & xdecNode.SelectNodes("//CEPC:OR-Assessment-End-Date", ns).Item(0).InnerText
+                                If xdecNode.SelectNodes(".//CEPC:OR-Assessment-Start-Date", ns).Count > 0 And xdecNode.SelectNodes(".//CEPC:OR-Assessment-End-Date", ns).Count > 0 Then
+                                    s(5) = "Assessment Period: " & xdecNode.SelectNodes(".//CEPC:OR-Assessment-Start-Date", ns).Item(0).InnerText & " - " & xdecNode.SelectNodes(".//CEPC:OR-Assessment-End-Date", ns).Item(0).InnerText
 
                                 Else
                                     s(5) = 0
                                 End If
 
-                                If xdecNode.SelectNodes("//CEPC:Start-Date", ns).Count > 0 Then
-                                    For i As Integer = 0 To xdecNode.SelectNodes("//CEPC:Start-Date", ns).Count - 1
+                                If xdecNode.SelectNodes(".//CEPC:Start-Date", ns).Count > 0 Then
+                                    For i As Integer = 0 To xdecNode.SelectNodes(".//CEPC:Start-Date", ns).Count - 1
                                         ' Each pass raises the upper bound by one, so the i-th
                                         ' measurement period lands in s(i + 6). With the caller's
                                         ' six-slot array, the first pass grows it to seven
                                         ' elements and writes s(6).
                                         ReDim Preserve s(s.Length)
                                         ' Start-Date and End-Date nodes are paired by position, so
-                                        ' the i-th End-Date in the document is taken as the end of
+                                        ' the i-th End-Date in the report is taken as the end of
                                         ' the i-th Start-Date's period.
-                                        s(i + 6) = Replace(xdecNode.SelectNodes("//CEPC:Start-Date", ns).Item(i).ParentNode.Name, "CEPC:", "") + " Measurement Period: " & xdecNode.SelectNodes("//CEPC:Start-Date", ns).Item(i).InnerText & " - " & xdecNode.SelectNodes("//CEPC:End-Date", ns).Item(i).InnerText
+                                        s(i + 6) = Replace(xdecNode.SelectNodes(".//CEPC:Start-Date", ns).Item(i).ParentNode.Name, "CEPC:", "") + " Measurement Period: " & xdecNode.SelectNodes(".//CEPC:Start-Date", ns).Item(i).InnerText & " - " & xdecNode.SelectNodes(".//CEPC:End-Date", ns).Item(i).InnerText
                                     Next
 
                                 End If
