@@ -191,9 +191,9 @@ Public Class decpg4b_Occupancy
                     Me.ComboBox1.Enabled = False
                     Me.TextBox_Benchmark1.Enabled = False
                 End If
-                ' And binds tighter than Or, so a tab is incomplete when (the box is empty and
-                ' enabled) or nothing is selected.
-                If TextBox_Benchmark1.Text = "" And TextBox_Benchmark1.Enabled Or ComboBox1.SelectedIndex = -1 Then b = False
+                ' A tab is incomplete when its enabled box does not hold hours within the
+                ' allowed range, or nothing is selected.
+                If TEHInvalid(TextBox_Benchmark1, i) Or ComboBox1.SelectedIndex = -1 Then b = False
             End If
             If TabControl1.TabPages(i).Name = "TabPage2" Then
                 If MaxHours(i) = "-" Or MaxHours(i) Is Nothing Then
@@ -201,7 +201,7 @@ Public Class decpg4b_Occupancy
                     Me.ComboBox2.Enabled = False
                     Me.TextBox_Benchmark2.Enabled = False
                 End If
-                If TextBox_Benchmark2.Text = "" And TextBox_Benchmark2.Enabled Or ComboBox2.SelectedIndex = -1 Then b = False
+                If TEHInvalid(TextBox_Benchmark2, i) Or ComboBox2.SelectedIndex = -1 Then b = False
             End If
             If TabControl1.TabPages(i).Name = "TabPage3" Then
                 If MaxHours(i) = "-" Or MaxHours(i) Is Nothing Then
@@ -209,7 +209,7 @@ Public Class decpg4b_Occupancy
                     Me.ComboBox3.Enabled = False
                     Me.TextBox_Benchmark3.Enabled = False
                 End If
-                If TextBox_Benchmark3.Text = "" And TextBox_Benchmark3.Enabled Or ComboBox3.SelectedIndex = -1 Then b = False
+                If TEHInvalid(TextBox_Benchmark3, i) Or ComboBox3.SelectedIndex = -1 Then b = False
             End If
             If TabControl1.TabPages(i).Name = "TabPage4" Then
                 If MaxHours(i) = "-" Or MaxHours(i) Is Nothing Then
@@ -217,7 +217,7 @@ Public Class decpg4b_Occupancy
                     Me.ComboBox4.Enabled = False
                     Me.TextBox_Benchmark4.Enabled = False
                 End If
-                If TextBox_Benchmark4.Text = "" And TextBox_Benchmark4.Enabled Or ComboBox4.SelectedIndex = -1 Then b = False
+                If TEHInvalid(TextBox_Benchmark4, i) Or ComboBox4.SelectedIndex = -1 Then b = False
             End If
             If TabControl1.TabPages(i).Name = "TabPage5" Then
                 If MaxHours(i) = "-" Or MaxHours(i) Is Nothing Then
@@ -225,11 +225,17 @@ Public Class decpg4b_Occupancy
                     Me.ComboBox5.Enabled = False
                     Me.TextBox_Benchmark5.Enabled = False
                 End If
-                If TextBox_Benchmark5.Text = "" And TextBox_Benchmark5.Enabled Or ComboBox5.SelectedIndex = -1 Then b = False
+                If TEHInvalid(TextBox_Benchmark5, i) Or ComboBox5.SelectedIndex = -1 Then b = False
             End If
         Next
         EC(b)
     End Sub
+
+    Private Function TEHInvalid(ByVal tb As TextBox, ByVal i As Integer) As Boolean
+        If Not tb.Enabled Then Return False
+        If Not IsNumeric(tb.Text) Then Return True
+        Return CDec(tb.Text) > CDec(MaxHours(i)) Or CDec(tb.Text) < CDec(MinHours(i))
+    End Function
 #End Region
 
 #Region "Bench_1"
@@ -240,7 +246,7 @@ Public Class decpg4b_Occupancy
     ''' </summary>
     Private Function CheckHours(ByVal i As Integer) As Boolean
         Dim Complete As Boolean
-        If ActiveFile.OccupancyLevel(i) = "Extended Occupancy" AndAlso (ActiveFile.TotalEquivalent(i) < MinHours(i) OrElse ActiveFile.TotalEquivalent(i) > MaxHours(i)) Then 'If required - check value and update panel
+        If ActiveFile.OccupancyLevel(i) = "Extended Occupancy" AndAlso (ActiveFile.TotalEquivalent(i) Is Nothing OrElse ActiveFile.TotalEquivalent(i) < MinHours(i) OrElse ActiveFile.TotalEquivalent(i) > MaxHours(i)) Then 'If required - check value and update panel
             Complete = False
             TEH_Error(i)
         Else
@@ -273,10 +279,9 @@ Public Class decpg4b_Occupancy
         ' Skips benchmarks beyond Benchmark_count, whose limit arrays have no entry at this index.
         If MaxHours.Length > 0 Then
             If IsNumeric(TextBox_Benchmark1.Text) Then
-                ' CLng rounds before comparing, so with a maximum of 3000 the entry 3000.4 passes,
-                ' while 3000.6 becomes 3001 and fails. Occ_Calcs is still given the unrounded CDec
-                ' value.
-                If CLng(TextBox_Benchmark1.Text) > CLng(MaxHours(0)) Or CLng(TextBox_Benchmark1.Text) < CLng(MinHours(0)) Then
+                ' The unrounded value is compared, so with a maximum of 3000 the entry 3000.4
+                ' fails. Occ_Calcs is given the same CDec value.
+                If CDec(TextBox_Benchmark1.Text) > CDec(MaxHours(0)) Or CDec(TextBox_Benchmark1.Text) < CDec(MinHours(0)) Then
                     TEH_Error(0)
                     EC(False)
                 Else
@@ -318,7 +323,7 @@ Public Class decpg4b_Occupancy
     Private Sub TextBox_Benchmark2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Benchmark2.TextChanged
         If MaxHours.Length > 1 Then
             If IsNumeric(TextBox_Benchmark2.Text) Then
-                If CLng(TextBox_Benchmark2.Text) > CLng(MaxHours(1)) Or CLng(TextBox_Benchmark2.Text) < CLng(MinHours(1)) Then
+                If CDec(TextBox_Benchmark2.Text) > CDec(MaxHours(1)) Or CDec(TextBox_Benchmark2.Text) < CDec(MinHours(1)) Then
                     TEH_Error(1)
                     EC(False)
                 Else
@@ -350,7 +355,7 @@ Public Class decpg4b_Occupancy
     Private Sub TextBox_Benchmark3_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Benchmark3.TextChanged
         If MaxHours.Length > 2 Then
             If IsNumeric(TextBox_Benchmark3.Text) Then
-                If CLng(TextBox_Benchmark3.Text) > CLng(MaxHours(2)) Or CLng(TextBox_Benchmark3.Text) < CLng(MinHours(2)) Then
+                If CDec(TextBox_Benchmark3.Text) > CDec(MaxHours(2)) Or CDec(TextBox_Benchmark3.Text) < CDec(MinHours(2)) Then
                     TEH_Error(2)
                     EC(False)
                 Else
@@ -382,7 +387,7 @@ Public Class decpg4b_Occupancy
     Private Sub TextBox_Benchmark4_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox_Benchmark4.TextChanged
         If MaxHours.Length > 3 Then
             If IsNumeric(TextBox_Benchmark4.Text) Then
-                If CLng(TextBox_Benchmark4.Text) > CLng(MaxHours(3)) Or CLng(TextBox_Benchmark4.Text) < CLng(MinHours(3)) Then
+                If CDec(TextBox_Benchmark4.Text) > CDec(MaxHours(3)) Or CDec(TextBox_Benchmark4.Text) < CDec(MinHours(3)) Then
                     TEH_Error(3)
                     EC(False)
                 Else
@@ -414,7 +419,7 @@ Public Class decpg4b_Occupancy
     Private Sub TextBox_Benchmark5_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox_Benchmark5.TextChanged
         If MaxHours.Length > 4 Then
             If IsNumeric(TextBox_Benchmark5.Text) Then
-                If CLng(TextBox_Benchmark5.Text) > CLng(MaxHours(4)) Or CLng(TextBox_Benchmark5.Text) < CLng(MinHours(4)) Then
+                If CDec(TextBox_Benchmark5.Text) > CDec(MaxHours(4)) Or CDec(TextBox_Benchmark5.Text) < CDec(MinHours(4)) Then
                     TEH_Error(4)
                     EC(False)
                 Else
