@@ -120,7 +120,7 @@ Partial Public Class decpg7_Separables
                     End If
                     ' The counter tracks "Yes" selections minus the others and is checked against
                     ' the tab count when an area is turned off.
-                    EnabledTabs += 1
+                    SetAreaState(0, 1)
                 Case "ComboBox2"
                     TextBox_B2_SeparableArea.Enabled = True
                     If skip = False Then REvent(False)
@@ -130,7 +130,7 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
+                    SetAreaState(1, 1)
                 Case "ComboBox3"
                     TextBox_B3_SeparableArea.Enabled = True
                     If skip = False Then REvent(False)
@@ -140,7 +140,7 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
+                    SetAreaState(2, 1)
                 Case "ComboBox4"
                     TextBox_B4_SeparableArea.Enabled = True
                     If skip = False Then REvent(False)
@@ -150,7 +150,7 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
+                    SetAreaState(3, 1)
                 Case "ComboBox5"
                     TextBox_B5_SeparableArea.Enabled = True
                     If skip = False Then REvent(False)
@@ -160,7 +160,7 @@ Partial Public Class decpg7_Separables
                     Else
                         Button_Next.Enabled = False
                     End If
-                    EnabledTabs += 1
+                    SetAreaState(4, 1)
             End Select
         Else
             Select Case SelCbox.Name
@@ -178,7 +178,7 @@ Partial Public Class decpg7_Separables
                             ResetFDataE(C)
                         End If
                     Next
-                    EnabledTabs -= 1
+                    SetAreaState(0, -1)
                     GroupBox2.Enabled = False
                 Case "ComboBox2"
                     TextBox_B2_SeparableArea.Enabled = False
@@ -189,7 +189,7 @@ Partial Public Class decpg7_Separables
                             ResetFDataE(C)
                         End If
                     Next
-                    EnabledTabs -= 1
+                    SetAreaState(1, -1)
                     GroupBox4.Enabled = False
                 Case "ComboBox3"
                     TextBox_B3_SeparableArea.Enabled = False
@@ -200,7 +200,7 @@ Partial Public Class decpg7_Separables
                             ResetFDataE(C)
                         End If
                     Next
-                    EnabledTabs -= 1
+                    SetAreaState(2, -1)
                     GroupBox6.Enabled = False
                 Case "ComboBox4"
                     TextBox_B4_SeparableArea.Enabled = False
@@ -211,7 +211,7 @@ Partial Public Class decpg7_Separables
                             ResetFDataE(C)
                         End If
                     Next
-                    EnabledTabs -= 1
+                    SetAreaState(3, -1)
                     GroupBox8.Enabled = False
                 Case "ComboBox5"
                     TextBox_B5_SeparableArea.Enabled = False
@@ -222,12 +222,12 @@ Partial Public Class decpg7_Separables
                             ResetFDataE(C)
                         End If
                     Next
-                    EnabledTabs -= 1
+                    SetAreaState(4, -1)
                     GroupBox10.Enabled = False
             End Select
-            ' EnabledTabs starts at zero and moves by one on each selection, so this is reached
-            ' when the net count equals minus the tab count; with five tabs, five "No" selections
-            ' from the start give -5.
+            ' EnabledTabs starts at zero and each area adds one while set to "Yes" and takes one
+            ' away while set to anything else, so this is reached when the net count equals minus
+            ' the tab count; with five tabs, five areas not set to "Yes" give -5.
             If EnabledTabs = -(TabControl1.TabPages.Count) Then
                 REvent(True)
                 Button_Next.Enabled = True
@@ -235,6 +235,11 @@ Partial Public Class decpg7_Separables
             Label11.Text = ""
             Label11.ForeColor = Color.Black
         End If
+    End Sub
+    Private AreaState(4) As Integer
+    Private Sub SetAreaState(Index As Integer, Value As Integer)
+        EnabledTabs += Value - AreaState(Index)
+        AreaState(Index) = Value
     End Sub
     ''' <summary>
     ''' Puts one fuel entry back to its blank, disabled state: unchecked, text and dates cleared,
