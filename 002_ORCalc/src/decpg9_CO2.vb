@@ -136,7 +136,7 @@ Public Class decpg9_CO2
 
     Sub CheckBoxes(ByVal enable As Boolean)
 
-        If enable = False Then
+        If enable = False Or (haveOther And TextBox_CO2factor_Other.Text = "") Or (haveDH And TextBox_CO2factor_DistrictHeating.Text = "") Or (haveDC And TextBox_CO2factor_DistrictCooling.Text = "") Then
             Button_Next.Enabled = False
             REvent(False)
         Else
