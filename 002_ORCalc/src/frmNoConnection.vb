@@ -67,6 +67,7 @@ Public Class frmNoConnection
         If result = Windows.Forms.DialogResult.OK Then
             ReaFilePath = REAFile.FileName
         End If
+        REAFile.Dispose()
     End Sub
 
     Private Sub OK_Button_Click(sender As Object, e As EventArgs) Handles OK_Button.Click
