@@ -111,6 +111,10 @@ Public Class PagesTests
     <Fact>
     Public Sub E1_InitialInformation_ChecksPostcodeAgainstCips_KeepsEntriesAndAssessorSettings()
         NewProjectWithE1()
+        SetText("TextBox_EPC", "12a") ' pasted: the key filter refuses letters
+        Assert.Equal("Asset Rating must be > -999 and < 999", T("Label_Comment"))
+        Assert.False(NextEnabled())
+        SetText("TextBox_EPC", "")
         SetText("MaskedTextBox_PostCode", "ZZ1 1AA")
         Assert.Contains("does not match CIPS", T("Label_Comment"))
         Assert.False(NextEnabled())
@@ -184,11 +188,17 @@ Public Class PagesTests
     End Function
 
     <Fact>
-    Public Sub E2i3_PreviousRatings_ImportedFromEarlierDec_RefusesFileWithoutDec()
+    Public Sub E2i3_PreviousRatings_ImportedFromEarlierDec_RefusesFileWithoutDecOrNotXml()
         NewProjectWithE1()
         ChooseBenchmarks()
         EnterFloorAreas()
         Open("E2i3")
+        Dim broken = Path.Combine(Dir, "broken.xml")
+        IO.File.WriteAllText(broken, "<ns1:LodgeReportRequest")
+        Harness.Answer(Harness.FileDialog(broken))
+        DirectCast(C("PY1Import"), Button).PerformClick()
+        Harness.Pump()
+        Assert.Contains(Harness.Messages, Function(m) m.Contains("error while importing the XML file"))
         Harness.Answer(Harness.FileDialog(EarlierReport(2)))
         DirectCast(C("PY1Import"), Button).PerformClick()
         Harness.Pump()
@@ -328,6 +338,7 @@ Public Class PagesTests
         Pick("ComboBox1", 0)
         Pick("ComboBox2", 0)
         Assert.False(NextEnabled()) ' rated output not yet given
+        Open("E2i10") ' choosing the page again stores it without the output
         SetText("TextBox1", "120")
         Pick("ComboBox4", 1)
         NextPage("E3i1")
