@@ -1,5 +1,5 @@
 ''' <summary>
-''' Page E2i6 (issue 6): a new DEC heated by natural gas over 2023, as entered on E1.
+''' Page E2i6: a new DEC heated by natural gas over 2023, as entered on E1.
 ''' </summary>
 Public Class FuelConsumptionTests
     Implements IDisposable

@@ -1,6 +1,5 @@
 ''' <summary>
-''' The main window's jobs (issue 4), each driven through frmMDI's menus as LoadModule.Main sets
-''' it up.
+''' The main window's jobs, each driven through frmMDI's menus as LoadModule.Main sets it up.
 ''' </summary>
 Public Class MainWindowTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports System.Xml
 
 ''' <summary>
-''' The existing pages (issue 12), each opened as the main window opens it (MDIChangePage), filled
+''' The existing pages, each opened as the main window opens it (MDIChangePage), filled
 ''' as a user would, moved on with Next, saved and reopened; each also flags one wrong entry.
 ''' </summary>
 Public Class PagesTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Reference data (issue 5): the shipped DUMMY CIPS.xml and Recommendations.rxml, read by the
+''' Reference data: the shipped DUMMY CIPS.xml and Recommendations.rxml, read by the
 ''' program's own code.
 ''' </summary>
 Public Class ReferenceDataTests
