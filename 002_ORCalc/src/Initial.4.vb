@@ -1,5 +1,5 @@
 Imports System.Drawing.Text
-Imports CustContLib.Common
+Imports CustContLib
 Partial Public Class Initial
     Inherits MyForm
 

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.Design
-Imports CustomControlLibrary.SpecializedControls
-Imports ORGenerator
+Imports CustContLib
+Imports ORGen
 Imports PdfSharp
 
 Partial Class ORCFile

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports CustomControlLibrary
+Imports CustContLib
 
 Partial Class decpg7_Separables
     Inherits MyForm
