@@ -86,8 +86,7 @@ Public Class decpg9_CO2
             Try
                 ' Decimal.Round rounds halves to even by default: 0.235 becomes 0.24, 0.225
                 ' becomes 0.22.
-                Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_Other.Text), 2)
-                TempFactors(9) = foo1
+                TempFactors(9) = Decimal.Round(CDec(TextBox_CO2factor_Other.Text), 2)
                 CheckBoxes(True)
             Catch ex As Exception
 
@@ -105,8 +104,7 @@ Public Class decpg9_CO2
         Else
 
             Try
-                Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_DistrictHeating.Text), 2)
-                TempFactors(10) = foo1
+                TempFactors(10) = Decimal.Round(CDec(TextBox_CO2factor_DistrictHeating.Text), 2)
                 CheckBoxes(True)
             Catch ex As Exception
 
@@ -123,8 +121,7 @@ Public Class decpg9_CO2
             CheckBoxes(False)
         Else
             Try
-                Dim foo1 As Decimal = Decimal.Round(CDec(TextBox_CO2factor_DistrictCooling.Text), 2)
-                TempFactors(11) = foo1
+                TempFactors(11) = Decimal.Round(CDec(TextBox_CO2factor_DistrictCooling.Text), 2)
                 CheckBoxes(True)
             Catch ex As Exception
 
