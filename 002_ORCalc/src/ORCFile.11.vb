@@ -24,29 +24,29 @@ Partial Friend Class ORCFile
             THOSR += tempTF
             ' The accumulators are nullable, so each must be set to 0 before the first call or the
             ' sum stays Nothing.
-            Dim temp_77 As Double? = CType(TH_MHF_CO2OSR, Double?)
+            Dim temp_Total As Double? = CType(TH_MHF_CO2OSR, Double?)
             ' Generation is divided by 0.8 before the fuel factor is applied, e.g. 800 kWh counts
             ' as 1,000 kWh of main heating fuel.
             Dim temp_MHF As Double = CDbl(tempTF) / 0.8
             Dim temp_Facts As Double? = CType(TempFactors.FindValuefromName(MainHeatingFuel), Double?)
             Dim temp_result As Double? = temp_MHF * temp_Facts
-            TH_MHF_CO2OSR = CType(temp_77 + temp_result, Decimal?)
+            TH_MHF_CO2OSR = CType(temp_Total + temp_result, Decimal?)
         ElseIf OSRType(i) = 3 Then
             THOSR += tempTF
-            Dim temp_77 As Double? = CType(TH_Gas_CO2OSR, Double?)
+            Dim temp_Total As Double? = CType(TH_Gas_CO2OSR, Double?)
             Dim temp_MHF As Double = CDbl(tempTF) / 0.8
             Dim temp_Facts As Double? = CType(TempFactors.FindValuefromName("Natural Gas"), Double?)
             Dim temp_result As Double? = temp_MHF * temp_Facts
-            TH_Gas_CO2OSR = CType(temp_77 + temp_result, Decimal?)
+            TH_Gas_CO2OSR = CType(temp_Total + temp_result, Decimal?)
         ElseIf OSRType(i) = 2 Then
             TCOSR += tempTF
-            Dim temp_77 As Double? = CType(TCCO2OSR, Double?)
+            Dim temp_Total As Double? = CType(TCCO2OSR, Double?)
             ' Generation is divided by 2.25 before the electricity factor is applied, e.g. 450 kWh
             ' counts as 200 kWh.
             Dim temp_MHF As Double = CDbl(tempTF) / 2.25
             Dim temp_Facts As Double? = CType(TempFactors.FindValuefromName("Electricity"), Double?)
             Dim temp_result As Double? = temp_MHF * temp_Facts
-            TCCO2OSR = CType(temp_77 + temp_result, Decimal?)
+            TCCO2OSR = CType(temp_Total + temp_result, Decimal?)
         End If
 
     End Sub
