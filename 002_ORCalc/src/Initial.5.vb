@@ -226,7 +226,7 @@ Partial Public Class Initial
         'For Loop added to loop through all 12-slots incase end of FuelX is taken into account.
         For ForType = 0 To 11
             If ActiveFile.FuelStartDate(ForType) IsNot Nothing And ActiveFile.FuelEndDate(ForType) IsNot Nothing And ActiveFile.FuelConsumption(ForType) IsNot Nothing Then
-                IdealFuelDiff = CInt(31)
+                IdealFuelDiff = 31
                 ' This is the larger of the start gap and the end gap in days. For example, a fuel
                 ' period from 1 January to 31 December against an assessment starting 1 March has
                 ' a start gap of 59 days, which is over 31 and so warns.
@@ -309,9 +309,9 @@ Partial Public Class Initial
                 ' 1. A gap of 31 days or less leaves DECStatus at 0.
                 tempFuelDiff = CInt(Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, CDate(MaskedTextBox_Main_Heating_Start.Text)), CDate(MaskedTextBox_Main_Heating_End.Text))))
                 If ComboBox_Main_Heat_Fuel.SelectedIndex = 0 Then
-                    IdealFuelDiff = CInt(31)
+                    IdealFuelDiff = 31
                 Else
-                    IdealFuelDiff = CInt(31)
+                    IdealFuelDiff = 31
                 End If
                 ActiveFile.DECStatus = 0
                 If tempFuelDiff <= IdealFuelDiff And tempFuelDiff > 7 Then '1 week LEQ diff LEQ 31 days

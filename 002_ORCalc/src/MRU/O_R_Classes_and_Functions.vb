@@ -279,7 +279,7 @@ Module XML_Functions
         Dim node As XmlNode = GetHashNode(xmldoc, HashIdentifier, nsp)
         Dim nodelist As XmlNodeList
         If node Is Nothing Then
-            node = CType(xmldoc.CreateComment(""), XmlNode)
+            node = xmldoc.CreateComment("")
             xmldoc.AppendChild(node)
         End If
         nodelist = xmldoc.SelectNodes(strNodePath, nsp)
