@@ -238,7 +238,7 @@ Partial Friend Class ORCFile
     ''' Matching is exact and case-sensitive, so "Smokeless fuel (inc coke)" does not match. Any
     ''' unmatched string returns 0, the same code as "Electricity".
     ''' </summary>
-    Public Function FindMHFFromNumber(str As String) As Integer
+    Public Function FindNumberFromMHF(str As String) As Integer
         Select Case str
             Case "Electricity"
                 Return 0

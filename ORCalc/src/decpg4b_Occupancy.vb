@@ -479,7 +479,7 @@ Public Class decpg4b_Occupancy
 
     Private Sub Button_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Next.Click
         Dim PageNo As String
-        Dim mainfuelindex As Integer = ActiveFile.FindMHFFromNumber(ActiveFile.MainHeatingFuel)
+        Dim mainfuelindex As Integer = ActiveFile.FindNumberFromMHF(ActiveFile.MainHeatingFuel)
         ' Distance in days between start+365 and the end date. For example, start at day 0 and end
         ' at day 364 gives |365 - 364| = 1.
         Dim DaysOfUse As Integer = CInt(Math.Abs(DateDiff(DateInterval.Day, DateAdd(DateInterval.Day, 365, ActiveFile.FuelStartDate(mainfuelindex).Value), ActiveFile.FuelEndDate(mainfuelindex).Value)))
