@@ -228,12 +228,12 @@ Public Class BuildingInfo
                     Dim StringType As String = OSRTypeText(ESType)
                     ' Generation is scaled to a year by Year_Energy and rounded, giving a line
                     ' such as "Type1 PV: 3500 kWh " followed by the type text.
-                    Dim llINEnGEN As String = ESName + ": " + Math.Round(ActiveFile.Year_Energy(Generation, StartDate, EndDate)).ToString() + " kWh " + StringType
+                    Dim GenerationLine As String = ESName + ": " + Math.Round(ActiveFile.Year_Energy(Generation, StartDate, EndDate)).ToString() + " kWh " + StringType
 
                     If s(4) = "" Then
-                        s(4) = llINEnGEN
+                        s(4) = GenerationLine
                     Else
-                        s(4) += ";" + vbNewLine + llINEnGEN
+                        s(4) += ";" + vbNewLine + GenerationLine
                     End If
                 Next
             End If
