@@ -143,57 +143,57 @@ Partial Class ORCFile
                             fuelname = "District Cooling"
                     End Select
 
-                    Dim varibname As String = ""
+                    Dim SpecEnergy As String = ""
 
                     If .Sp1Consumption(count).HasValue Then
-                        varibname = Math.Round(.Year_Energy(.Sp1Consumption(count).Value, .Sp1StartDate(count).Value, .Sp1EndDate(count).Value), 0) & " kWh " & fuelname
+                        SpecEnergy = Math.Round(.Year_Energy(.Sp1Consumption(count).Value, .Sp1StartDate(count).Value, .Sp1EndDate(count).Value), 0) & " kWh " & fuelname
 
                         ' A Nothing string equals "" in VB, so the first entry goes in without a
                         ' leading comma, e.g. "1200 kWh Electricity, 300 kWh Oil".
                         If SpecArea(0) = "" Then
-                            SpecArea(0) = varibname
+                            SpecArea(0) = SpecEnergy
                         Else
-                            SpecArea(0) = SpecArea(0) & ", " & varibname
+                            SpecArea(0) = SpecArea(0) & ", " & SpecEnergy
                         End If
                     End If
 
                     If .Sp2Consumption(count).HasValue Then
-                        varibname = Math.Round(.Year_Energy(.Sp2Consumption(count).Value, .Sp2StartDate(count).Value, .Sp2EndDate(count).Value), 0) & " kWh " & fuelname
+                        SpecEnergy = Math.Round(.Year_Energy(.Sp2Consumption(count).Value, .Sp2StartDate(count).Value, .Sp2EndDate(count).Value), 0) & " kWh " & fuelname
 
                         If SpecArea(1) = "" Then
-                            SpecArea(1) = varibname
+                            SpecArea(1) = SpecEnergy
                         Else
-                            SpecArea(1) = SpecArea(1) & ", " & varibname
+                            SpecArea(1) = SpecArea(1) & ", " & SpecEnergy
                         End If
                     End If
 
                     If .Sp3Consumption(count).HasValue Then
-                        varibname = Math.Round(.Year_Energy(.Sp3Consumption(count).Value, .Sp3StartDate(count).Value, .Sp3EndDate(count).Value), 0) & " kWh " & fuelname
+                        SpecEnergy = Math.Round(.Year_Energy(.Sp3Consumption(count).Value, .Sp3StartDate(count).Value, .Sp3EndDate(count).Value), 0) & " kWh " & fuelname
 
                         If SpecArea(2) = "" Then
-                            SpecArea(2) = varibname
+                            SpecArea(2) = SpecEnergy
                         Else
-                            SpecArea(2) = SpecArea(2) & ", " & varibname
+                            SpecArea(2) = SpecArea(2) & ", " & SpecEnergy
                         End If
                     End If
 
                     If .Sp4Consumption(count).HasValue Then
-                        varibname = Math.Round(.Year_Energy(.Sp4Consumption(count).Value, .Sp4StartDate(count).Value, .Sp4EndDate(count).Value), 0) & " kWh " & fuelname
+                        SpecEnergy = Math.Round(.Year_Energy(.Sp4Consumption(count).Value, .Sp4StartDate(count).Value, .Sp4EndDate(count).Value), 0) & " kWh " & fuelname
 
                         If SpecArea(3) = "" Then
-                            SpecArea(3) = varibname
+                            SpecArea(3) = SpecEnergy
                         Else
-                            SpecArea(3) = SpecArea(3) & ", " & varibname
+                            SpecArea(3) = SpecArea(3) & ", " & SpecEnergy
                         End If
                     End If
 
                     If .Sp5Consumption(count).HasValue Then
-                        varibname = Math.Round(.Year_Energy(.Sp5Consumption(count).Value, .Sp5StartDate(count).Value, .Sp5EndDate(count).Value), 0) & " kWh " & fuelname
+                        SpecEnergy = Math.Round(.Year_Energy(.Sp5Consumption(count).Value, .Sp5StartDate(count).Value, .Sp5EndDate(count).Value), 0) & " kWh " & fuelname
 
                         If SpecArea(4) = "" Then
-                            SpecArea(4) = varibname
+                            SpecArea(4) = SpecEnergy
                         Else
-                            SpecArea(4) = SpecArea(4) & ", " & varibname
+                            SpecArea(4) = SpecArea(4) & ", " & SpecEnergy
                         End If
                     End If
 
