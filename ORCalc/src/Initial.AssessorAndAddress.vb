@@ -412,25 +412,19 @@ Partial Public Class Initial
 
         If GV.LoadNow = 0 Then
 
-            If MaskedTextBox_EAnumber.Text.Length <> 10 Then
+            ' CheckAssessorNumberFormat fails any length other than 10 too, so a wrong length and
+            ' a wrong format of the right length both set the error.
+            If Not CheckAssessorNumberFormat() Then
 
                 MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits.")
                 Label_Comment.ForeColor = Color.Red
                 Label_Comment.Text = "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits."
 
             Else
-                ' When the length is 10 but the format fails, the error is set as for a wrong
-                ' length.
-                If CheckAssessorNumberFormat() Then
-                    MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "")
-                    Label_Comment.Text = ""
-                    Label_Comment.ForeColor = Color.Black
+                MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "")
+                Label_Comment.Text = ""
+                Label_Comment.ForeColor = Color.Black
 
-                Else
-                    MDI.ErrorProvider1.SetError(MaskedTextBox_EAnumber, "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits.")
-                    Label_Comment.ForeColor = Color.Red
-                    Label_Comment.Text = "Please enter the Energy Assessor number, this should be 4 letters or special characters followed by 6 digits."
-                End If
             End If
 
             CheckForAssessorDetails()
