@@ -57,6 +57,11 @@ Public Module Harness
         ActiveFile = Nothing
         ORC_MDI_Pages.CurrentForm = Nothing
         DataLoaded = False
+        ' libgdiplus can corrupt its heap when the finalizer thread deletes fonts while this thread
+        ' makes new ones; so the test's garbage is finalized here, while this thread waits
+        ' (tests/run makes the nursery big enough that no collection falls inside a test).
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     Public Sub Pump()
