@@ -62,6 +62,11 @@ Public Module Harness
         ' (tests/run makes the nursery big enough that no collection falls inside a test).
         GC.Collect()
         GC.WaitForPendingFinalizers()
+        If AnswerFailure IsNot Nothing Then
+            Dim failure = AnswerFailure
+            AnswerFailure = Nothing
+            Throw New InvalidOperationException("A dialog's answer failed: " & failure.Message, failure)
+        End If
     End Sub
 
     Public Sub Pump()
@@ -122,6 +127,7 @@ Public Module Harness
     End Sub
 
     Private ReadOnly Seen As New HashSet(Of Form)
+    Private AnswerFailure As Exception
 
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         Dim dlg = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Seen.Contains(f))
@@ -130,7 +136,14 @@ Public Module Harness
         ' each dialog to one answer.
         Seen.Add(dlg)
         If Answers.Count > 0 Then
-            Answers.Dequeue()(dlg)
+            ' Mono stops a timer for good when its Tick throws, and no later dialog would be
+            ' answered; so a failed answer cancels its dialog and Stop reports the failure.
+            Try
+                Answers.Dequeue()(dlg)
+            Catch ex As Exception
+                AnswerFailure = ex
+                dlg.DialogResult = DialogResult.Cancel
+            End Try
         ElseIf dlg.GetType().Name = "MessageBoxForm" Then
             Note(dlg)
             Dim b = dlg.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance)
