@@ -454,7 +454,7 @@ Module XML_Functions
         End Try
         Return var
     End Function
-    Friend Sub ChangeVar(ByRef logReply As String, ByVal n As XmlNode, ByVal nsp As XmlNamespaceManager, ByVal xpath As String, ByVal var As Object)
+    Friend Sub ChangeVar(ByRef logReply As String, ByVal n As XmlNode, ByVal nsp As XmlNamespaceManager, ByVal xpath As String, ByRef var As Object)
         Try
             If n.SelectSingleNode(xpath, nsp).InnerText = "" Then
                 var = Nothing
